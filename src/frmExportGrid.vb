@@ -37,10 +37,10 @@ Friend Class frmExportGrid
       Case TFileType.ftCSV
         dlgSaveSave.DefaultExt = "csv"
         dlgSaveSave.Filter = "CSV állományok (*.csv)|*.csv"
-      Case tffiletype.ftXML
+      Case TFileType.ftXML
         dlgSaveSave.DefaultExt = "xml"
         dlgSaveSave.Filter = "XML állományok (*.xml)|*.xml"
-      Case tffiletype.ftXLS
+      Case TFileType.ftXLS
         dlgSaveSave.DefaultExt = "xls"
         dlgSaveSave.Filter = "Microsoft Excel állományok (*.xls)|*.xls"
     End Select
@@ -119,7 +119,7 @@ Friend Class frmExportGrid
           strCSV = strCSV & """" & AppManager.RegExText("\x0d", AppManager.RegExText("\""", oCell.Value, """"""), vbLf) & """;"
         Next
 
-			Case tffiletype.ftXML
+			Case TFileType.ftXML
 
         oRootEl = xmlExport.DocumentElement
         oRowEl = xmlExport.CreateElement("sor")
@@ -137,7 +137,7 @@ Friend Class frmExportGrid
           iNum = iNum + 1
         Next
 
-			Case tffiletype.ftXLS
+			Case TFileType.ftXLS
 		End Select
 		
 		Select Case FFileType
@@ -145,8 +145,8 @@ Friend Class frmExportGrid
         ' Drops the last character, the ';' after the final cell. A row with cells A and B becomes
         ' "A";"B" and then a line break.
         strCSV = Strings.Left(strCSV, Len(strCSV) - 1) & vbCrLf
-			Case tffiletype.ftXML
-			Case tffiletype.ftXLS
+			Case TFileType.ftXML
+			Case TFileType.ftXLS
 		End Select
     End With
 	End Sub

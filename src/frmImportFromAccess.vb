@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Data.SqlServerCe
+Imports midabex.DbManager
 
 
 Public Class frmImportFromAccess

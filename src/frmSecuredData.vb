@@ -375,7 +375,7 @@ Friend Class frmSecuredData
                 ' When the date is missing, today is used as yyyyMMdd, with month and day padded
                 ' to two digits.
                 If k = "" Then
-                    k = Year(Today) & AppManager.FillCharL(Month(Today), 2, "0") & AppManager.FillCharL(Day(Today), 2, "0")
+                    k = Year(Today) & AppManager.FillCharL(Month(Today), 2, "0") & AppManager.FillCharL(DateAndTime.Day(Today), 2, "0")
                 End If
 
                 maiNap = Today

@@ -138,6 +138,6 @@ Friend Class frmSettings
     End Sub
 
     Private Sub btnEFeladoJegyzekBeallitas_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEFeladoJegyzekBeallitas.Click
-        frmEfeladojegyzek.MyShow(0, EFeladoJegyzekMode.Options, Me, False)
+        frmEfeladojegyzek.MyShow(0, EFeladoJegyzekMode.Settings, Me, False)
     End Sub
 End Class
