@@ -5,7 +5,7 @@ Imports System.IO
 Imports System.Xml.Serialization
 Imports System.Data.Common
 Imports System.Data.OleDb
-Imports midabex.kozos
+Imports appCore.AppManager
 Imports System.Data.Objects
 
 ''' <summary>

@@ -131,25 +131,6 @@ Friend Class frmSecuredData
     ''' Converts the gross fees in a tariff document to net fees in place, using each node's own AFA
     ''' percentage.
     ''' </summary>
-    Private Sub ConvertDijToNetto(ByRef iXML As XmlDocument)
-        Dim nodeList As XmlNodeList
-        Dim j As Integer
-        Dim Afa, bruttoErt As Decimal
-
-        ' Only nodes with dij > 0 and AFA > 0 are touched, so entries of -1 and zero fees pass
-        ' through unchanged.
-        nodeList = iXML.DocumentElement.SelectNodes("(//sav | //szolg | //alap | //delta | //minimum | //maximum | //utanvetel | //kiserocsomag_alap)[dij>0 and AFA>0]")
-        For j = 0 To nodeList.Count - 1
-            bruttoErt = nodeList(j).SelectSingleNode("dij").InnerText
-            Afa = nodeList(j).SelectSingleNode("AFA").InnerText
-
-            ' net = gross / (100 + AFA) * 100, rounded to a whole number. Example: dij 1270 with
-            ' AFA 27 gives 1270 / 127 * 100 = 1000. Math.Round uses banker's rounding, so 12.5
-            ' becomes 12.
-            nodeList(j).SelectSingleNode("dij").InnerText = Math.Round(bruttoErt / (100 + Afa) * 100)
-        Next
-    End Sub
-
     ''' <summary>
     ''' Builds an HTML fee table for the selected record from the template files in the application
     ''' folder, writes it to dijtablazat.html and shows it in frmDijtablazat.
