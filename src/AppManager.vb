@@ -191,7 +191,7 @@ Namespace Global.appCore
 
 #Region "Fees and labels"
         ''' <summary>Service nodes of an item and the short codes the import and the exports use for them.</summary>
-        Private ReadOnly SzolgKodok As String(,) = {{"K_AA", "ALA"}, {"K_SKZ", "SK"}, {"K_TEV", "TV"}, {"K_TOR", "TOR"}, {"K_TER", "TER"},
+        Friend ReadOnly SzolgKodok As String(,) = {{"K_AA", "ALA"}, {"K_SKZ", "SK"}, {"K_TEV", "TV"}, {"K_TOR", "TOR"}, {"K_TER", "TER"},
             {"K_DU", "DU"}, {"K_MSZ", "SZO"}, {"K_BER", "POR"}, {"K_UK", "UK"}}
 
         Private Function NodeText(ByVal root As XmlNode, ByVal name As String) As String

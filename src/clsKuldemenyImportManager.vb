@@ -856,6 +856,186 @@ L0:     MsgBox("Az exportálás nem sikerült!", vbCritical)
     End Function
 
 
+    Private Const TelefonMinta As String = "^1\-\d{7}$|^[45689]\d\-\d{6}$|^[45689]\d\-\d{7}$|^[237][1-9]\-\d{6}$|^[237][1-9]\-\d{7}$|^[237]0\-\d{7}$"
+    Private Const EmailMinta As String = "^(([^<>()[\]\\.,;:\s@\""]+(\.[^<>()[\]\\.,;:\s@\""]+)*)|(\"".+\""))@((\[[0-9]{1,3}\.[0-9]{1,3}\.[0-9]{1,3}\.[0-9]{1,3}\])|(([a-zA-Z\-0-9]+\.)+[a-zA-Z]{2,}))$"
+
+    ''' <summary>
+    ''' The services XML of a record: every node of BuildSzolgXML, the weight, the services its codes name, the declared
+    ''' value, the cash on delivery and the e-notification (phone "T" or e-mail "E").
+    ''' </summary>
+    Private Function SzolgXML(ByVal Kuldemeny As clsKuldemeny) As XmlDocument
+        Dim x As New XmlDocument
+        x.LoadXml("<szolgaltatasok/>")
+        BuildSzolgXML(x)
+        For Each n As XmlNode In x.DocumentElement.ChildNodes
+            n.InnerText = If(n.Name = "K_EFC_TIPUS" OrElse n.Name = "K_EFC_ADAT", "", "0")
+        Next
+        Dim kodok = If(Kuldemeny.Kulonszolgaltatasok, "").Split(","c).Select(Function(c) c.Trim()).ToList()
+        With x.DocumentElement
+            .SelectSingleNode("suly").InnerText = Kuldemeny.Tomeg
+            For i = 0 To AppManager.SzolgKodok.GetLength(0) - 1
+                If kodok.Contains(AppManager.SzolgKodok(i, 1)) Then .SelectSingleNode(AppManager.SzolgKodok(i, 0)).InnerText = "1"
+            Next
+            .SelectSingleNode("K_ENY_OSSZEG").InnerText = Kuldemeny.Erteknyilvanitas
+            .SelectSingleNode("K_UV_OSSZEG").InnerText = Kuldemeny.Utanvetel
+            If kodok.Contains("EFC") Then
+                .SelectSingleNode("K_EFC_TIPUS").InnerText = If(Regex.IsMatch(If(Kuldemeny.EFC, ""), TelefonMinta), "T", "E")
+                .SelectSingleNode("K_EFC_ADAT").InnerText = If(Kuldemeny.EFC, "")
+            End If
+        End With
+        Return x
+    End Function
+
+    ''' <summary>
+    ''' Checks every record, and when none fails and CsakEllenorzes is False, saves them all into the open list with fees
+    ''' and new tracking numbers (in mode "C" as leader and companion parcels). One failing record blocks the whole save.
+    ''' CimiratValtozasbanErintettKuldemenyek gets the items whose printed label must be printed again.
+    ''' </summary>
+    Public Function AdatbazisbaTortenoImportalas(ByVal CsakEllenorzes As Boolean, ByRef CimiratValtozasbanErintettKuldemenyek As Collection) As Boolean
+        If Not CsakEllenorzes Then CimiratValtozasbanErintettKuldemenyek = New Collection
+        If DijtablazatXML IsNot Nothing Then
+            Dim fj = DbManager_FeladoJegyzek.GetFeladoJegyzekById(FeladojegyzekId)
+            If Not fj.megallapodasokReference.IsLoaded Then fj.megallapodasokReference.Load()
+            DijszamitasTipus = fj.megallapodasok.dsz_mod
+        End If
+        Dim ceLeft As Integer = AppManager.RagszamFree("CE"), cuLeft As Integer = AppManager.RagszamFree("CU")
+        Dim AdathibaVanE As Boolean = False
+        Dim EllenorzottRekordok As Int16 = 0
+
+        '-----------------------
+        'Ellenőrzések
+        '-----------------------
+        For Each Kuldemeny As clsKuldemeny In ImportalandoKuldemenyek
+            System.Windows.Forms.Application.DoEvents()
+            Kuldemeny.ImportalasErrorMessage = ""
+            Kuldemeny.ImportalasFigyelmeztetes = ""
+            Dim kodok = If(Kuldemeny.Kulonszolgaltatasok, "").Split(","c).Select(Function(c) c.Trim()).ToList()
+            If DijtablazatXML Is Nothing Then
+                Kuldemeny.ImportalasErrorMessage = "Csak nyitott feladójegyzékbe lehet importálni!"
+            ElseIf String.IsNullOrEmpty(Kuldemeny.Nev) Then
+                Kuldemeny.ImportalasErrorMessage = "A címzett neve nincs megadva!"
+            ElseIf String.IsNullOrEmpty(Kuldemeny.Iranyitoszam) Then
+                Kuldemeny.ImportalasErrorMessage = "Az irányítószám nincs megadva!"
+            ElseIf String.IsNullOrEmpty(Kuldemeny.Telepules) Then
+                Kuldemeny.ImportalasErrorMessage = "A település neve nincs megadva!"
+            ElseIf Not IranyitoszamEsTelepulesMegegyezik(Kuldemeny) Then
+                Kuldemeny.ImportalasErrorMessage = "Az irányítószám és a település nem egyezik meg!"
+            ElseIf Kuldemeny.Tomeg < 1 Or Kuldemeny.Tomeg > 30000 Then
+                Kuldemeny.ImportalasErrorMessage = "A tömeg 1 és 30000 g között lehet!"
+            ElseIf Not KulonszolgaltatasokEllenorzese(Kuldemeny) Then
+                Kuldemeny.ImportalasErrorMessage = "Ismeretlen különszolgáltatás!"
+            ElseIf Kuldemeny.Utanvetel > 0 AndAlso DijtablazatXML.DocumentElement.SelectNodes("utanvetel/savok/sav[number(hatar) >= " & Kuldemeny.Utanvetel & "]").Count = 0 Then
+                Kuldemeny.ImportalasErrorMessage = "Az utánvétel összegéhez nincs díjsáv!"
+            ElseIf Kuldemeny.Utanvetel > 50000 And Kuldemeny.Erteknyilvanitas <= 50000 Then
+                Kuldemeny.ImportalasErrorMessage = "Ha az utánvétel összege meghaladja az 50000 Ft-ot, akkor az érték min. 50001 Ft-nak kell lennie!"
+            ElseIf kodok.Contains("EFC") AndAlso Not (Regex.IsMatch(If(Kuldemeny.EFC, ""), TelefonMinta) Or Regex.IsMatch(If(Kuldemeny.EFC, ""), EmailMinta)) Then
+                Kuldemeny.ImportalasErrorMessage = "Az e-értesítés telefonszáma vagy email címe nem megfelelő!"
+            ElseIf Not String.IsNullOrEmpty(Kuldemeny.Email) AndAlso Not Regex.IsMatch(Kuldemeny.Email, EmailMinta) Then
+                Kuldemeny.ImportalasErrorMessage = "Az email cím nem megfelelő!"
+            ElseIf Not String.IsNullOrEmpty(Kuldemeny.Telefon) AndAlso Not Regex.IsMatch(Kuldemeny.Telefon, TelefonMinta) Then
+                Kuldemeny.ImportalasErrorMessage = "A telefonszám nem megfelelő!"
+            ElseIf Not VanElerhetoRagszam(Kuldemeny, ceLeft, cuLeft) Then
+                Kuldemeny.ImportalasErrorMessage = "Nincs szabad ragszám!"
+            Else
+                Dim x = SzolgXML(Kuldemeny)
+                If Not AppManager.ReCalcDij(x, DijtablazatXML, If(DijszamitasTipus = "C", "V", "D")) Then
+                    Kuldemeny.ImportalasErrorMessage = "Díjszámítás nem lehetséges!"
+                ElseIf Kuldemeny.Alapdij <> CInt(x.DocumentElement.SelectSingleNode("alapdij").InnerText) Or Kuldemeny.Dij <> CInt(x.DocumentElement.SelectSingleNode("dij").InnerText) Then
+                    Kuldemeny.ImportalasFigyelmeztetes = "A díj eltér az állományban megadottól, a számított díj kerül rögzítésre."
+                    Kuldemeny.Alapdij = CInt(x.DocumentElement.SelectSingleNode("alapdij").InnerText)
+                    Kuldemeny.Dij = CInt(x.DocumentElement.SelectSingleNode("dij").InnerText)
+                End If
+            End If
+            EllenorzottRekordok += 1
+            RaiseEvent EllenorzottRekordokSzama(EllenorzottRekordok)
+            If Kuldemeny.ImportalasErrorMessage <> "" Then AdathibaVanE = True
+        Next
+        If CsakEllenorzes Or AdathibaVanE Then Return False
+
+        '-----------------------
+        'Mentés
+        '-----------------------
+        RaiseEvent EllenorzottRekordokSzama(-1)
+        tmpKuldemenyek = (From k In DbManager.DbContext.kuldemenyek Where k.feladojegyzekek.id = FeladojegyzekId Select k).ToList
+        tmpVezerKuldemenyek = (From k In tmpKuldemenyek Where k.tipus = "V" Select k).ToList
+        Dim feladojegyzek = DbManager.DbContext.feladojegyzekek.First(Function(f) f.id = FeladojegyzekId)
+        EllenorzottRekordok = 0
+        For Each Kuldemeny As clsKuldemeny In ImportalandoKuldemenyek
+            System.Windows.Forms.Application.DoEvents()
+            Dim x = SzolgXML(Kuldemeny)
+            Dim tipus As String = "D"
+            Dim elozo As kuldemenyek = Nothing
+            If DijszamitasTipus = "C" Then
+                SetKuldemenyByTipus(Kuldemeny, x, CimiratValtozasbanErintettKuldemenyek)
+                tipus = Kuldemeny.Tipus
+            Else
+                ' A second item to the same address makes both multi-item sendings.
+                elozo = DbManager_Kuldmenyek.ListKuldemenyekByCimzettAdatok(FeladojegyzekId, Kuldemeny.Nev, Kuldemeny.Telepules, Kuldemeny.Cim, Kuldemeny.Iranyitoszam).FirstOrDefault
+                If elozo IsNot Nothing Then x.DocumentElement.SelectSingleNode("tobbkuld").InnerText = "1"
+            End If
+            AppManager.ReCalcDij(x, DijtablazatXML, tipus)
+
+            If DbManager_Partnerek.ListPartnerekByNevAndCim(Kuldemeny.Nev, Kuldemeny.Iranyitoszam, Kuldemeny.Cim).Count = 0 Then
+                DbManager_Partnerek.SavePartner(New partnerek With {.nev = Kuldemeny.Nev, .irsz = Kuldemeny.Iranyitoszam, .telepules = Kuldemeny.Telepules, .cim = Kuldemeny.Cim,
+                    .email = Kuldemeny.Email, .telefon = Kuldemeny.Telefon,
+                    .partnerkod = If(Not String.IsNullOrEmpty(Kuldemeny.Partnerkod) AndAlso DbManager_Partnerek.GetPartnerByPartnerKod(Kuldemeny.Partnerkod) Is Nothing, Kuldemeny.Partnerkod, "")})
+            End If
+
+            Dim ragszamId As Integer
+            Dim uj As New kuldemenyek With {.feladojegyzekek = feladojegyzek, .tipus = tipus, .cimirat_nyomtatva = "N", .id_vezer = 0,
+                .cimzett_nev = Kuldemeny.Nev, .cimzett_irsz = Kuldemeny.Iranyitoszam, .cimzett_telepules_1 = Kuldemeny.Telepules, .cimzett_cim = Kuldemeny.Cim,
+                .cimzett_email = Kuldemeny.Email, .cimzett_telefon = Kuldemeny.Telefon, .partnerkod = Kuldemeny.Partnerkod,
+                .ugyfeladat1 = Kuldemeny.Ugyfeladat1, .ugyfeladat2 = Kuldemeny.Ugyfeladat2, .megjegyzes = Kuldemeny.Megjegyzes,
+                .szolgaltatasok = x.InnerXml, .suly = Kuldemeny.Tomeg, .sulydij = CInt(x.DocumentElement.SelectSingleNode("alapdij").InnerText),
+                .dij_osszesen = CInt(x.DocumentElement.SelectSingleNode("dij").InnerText), .eny_osszeg = Kuldemeny.Erteknyilvanitas, .uv_osszeg = Kuldemeny.Utanvetel}
+            uj.ragszam = AppManager.RagszamGetNext(If(Kuldemeny.Utanvetel > 0, "CU", "CE"), ragszamId, True)
+            uj.ragszamok = DbManager.DbContext.ragszamok.First(Function(r) r.id = ragszamId)
+            DbManager_Kuldmenyek.SaveKuldmeny(uj)
+            tmpKuldemenyek.Add(uj)
+            Select Case tipus
+                Case "V"
+                    uj.id_vezer = uj.id
+                    DbManager_Kuldmenyek.SaveKuldmeny(uj)
+                    tmpVezerKuldemenyek.Add(uj)
+                Case "K"
+                    uj.id_vezer = Kuldemeny.VezerAzonosito
+                    DbManager_Kuldmenyek.SaveKuldmeny(uj)
+                    ' The leader is priced again on the shipment's new total weight.
+                    If AppManager.CheckVezercsomag(Kuldemeny.VezerAzonosito, DijtablazatXML, False) Then CimiratraVar(CimiratValtozasbanErintettKuldemenyek, Kuldemeny.VezerAzonosito)
+                Case "D"
+                    If elozo IsNot Nothing AndAlso Val(XmlOf(elozo).DocumentElement.SelectSingleNode("tobbkuld").InnerText) = 0 Then
+                        Dim ex = XmlOf(elozo)
+                        ex.DocumentElement.SelectSingleNode("tobbkuld").InnerText = "1"
+                        AppManager.ReCalcDij(ex, DijtablazatXML, "D")
+                        elozo.szolgaltatasok = ex.InnerXml
+                        elozo.sulydij = CInt(ex.DocumentElement.SelectSingleNode("alapdij").InnerText)
+                        elozo.dij_osszesen = CInt(ex.DocumentElement.SelectSingleNode("dij").InnerText)
+                        If elozo.cimirat_nyomtatva = "I" Then
+                            elozo.cimirat_nyomtatva = "N"
+                            CimiratraVar(CimiratValtozasbanErintettKuldemenyek, elozo.id)
+                        End If
+                        DbManager_Kuldmenyek.SaveKuldmeny(elozo)
+                    End If
+            End Select
+            EllenorzottRekordok += 1
+            RaiseEvent EllenorzottRekordokSzama(EllenorzottRekordok)
+        Next
+        SikeresImportalas = True
+        Return True
+    End Function
+
+    Private Function XmlOf(ByVal k As kuldemenyek) As XmlDocument
+        Dim x As New XmlDocument
+        x.LoadXml(k.szolgaltatasok)
+        Return x
+    End Function
+
+    ''' <summary>Queues an item for label reprinting once, with its tracking number.</summary>
+    Private Sub CimiratraVar(ByVal Kuldemenyek As Collection, ByVal id As Integer)
+        If Kuldemenyek.Cast(Of clsKuldemeny)().Any(Function(k) k.RekordAzonosito = id) Then Exit Sub
+        Kuldemenyek.Add(New clsKuldemeny With {.RekordAzonosito = id, .Ragszam = AppManager.GetRagszamFromKuldemenyRagszamViewRow(DbManager.GetKuldemenyRagszamViewByKuldemenyID(id).Rows(0))})
+    End Sub
+
     Private Sub Class_Initialize_Renamed()
         ' SikeresImportalas starts False for every new instance.
         SikeresImportalas = False

@@ -64,14 +64,13 @@ Friend Class frmExportGrid
 		
 		If editFileName.Text <> "" Then
 			Select Case FFileType
-				Case TFileType.ftCSV
+				Case TFileType.ftCSV, TFileType.ftXLS
 					strCSV = ""
 				Case TFileType.ftXML
           xmlExport = New XmlDocument
           ' Save writes the file in the encoding declared here; each row is appended under the
           ' <export> root.
           xmlExport.LoadXml("<?xml version=""1.0"" encoding=""iso-8859-2""?><export/>")
-				Case TFileType.ftXLS
 			End Select
 			
       ' WriteOutRow adds one per row, so the bar reaches Maximum exactly after the last row.
@@ -88,6 +87,10 @@ Friend Class frmExportGrid
           Call xmlExport.Save(editFileName.Text)
           xmlExport = Nothing
 				Case TFileType.ftXLS
+          ' As in frmExportKuldemenyek, the CSV text is read back into rows for the sheet.
+          Dim ole As New clsOleXlsManager
+          Call AppManager.InitExcel(ole, editFileName.Text)
+          ole.CreateNewXlsFile(AppManager.ReadCSV(strCSV, False))
 			End Select
 			
 			If hasError Then
@@ -112,7 +115,7 @@ Friend Class frmExportGrid
 
     With srcGrid
 		Select Case FFileType
-			Case TFileType.ftCSV
+			Case TFileType.ftCSV, TFileType.ftXLS
         For Each oCell In iRow.Cells
           ' Each cell is wrapped in double quotes and followed by ';', after the inner calls apply
           ' the \" and \x0d patterns to its value.
@@ -136,17 +139,14 @@ Friend Class frmExportGrid
 
           iNum = iNum + 1
         Next
-
-			Case TFileType.ftXLS
 		End Select
 		
 		Select Case FFileType
-			Case TFileType.ftCSV
+			Case TFileType.ftCSV, TFileType.ftXLS
         ' Drops the last character, the ';' after the final cell. A row with cells A and B becomes
         ' "A";"B" and then a line break.
         strCSV = Strings.Left(strCSV, Len(strCSV) - 1) & vbCrLf
 			Case TFileType.ftXML
-			Case TFileType.ftXLS
 		End Select
     End With
 	End Sub

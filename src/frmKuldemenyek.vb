@@ -454,6 +454,67 @@ Friend Class frmKuldemenyek
 
     End Sub
 
+    ''' <summary>
+    ''' Fills the grid with the list's items (read again from the database when bFromDb), in the stored sort order,
+    ''' filtered by the search text on the column of the selected cell, with the multi-checked rows coloured and the
+    ''' free tracking numbers counted.
+    ''' </summary>
+    Private Sub ReloadGrid(ByVal bFromDb As Boolean)
+        LockEvents = True
+        Dim searchColumn As String = If(dgvKuldemenyek.SelectedCells.Count > 0, dgvKuldemenyek.Columns(dgvKuldemenyek.SelectedCells(0).ColumnIndex).DataPropertyName, "cimzett_nev")
+        fjRow = DbManager_FeladoJegyzek.GetFeladoJegyzekById(IDfj)
+        If Not fjRow.megallapodasokReference.IsLoaded Then fjRow.megallapodasokReference.Load()
+        DSZ_MOD = fjRow.megallapodasok.dsz_mod
+        dgvKuldemenyek.Columns("osszsuly").Visible = DSZ_MOD = "C"
+
+        Dim query = CType(DbManager.DbContext.kuldemenyek.Where(Function(k) k.feladojegyzekek.id = IDfj), Objects.ObjectQuery(Of kuldemenyek))
+        Dim items = query.Execute(If(bFromDb, Objects.MergeOption.OverwriteChanges, Objects.MergeOption.AppendOnly)).OrderBy(Function(k) k.id).ToList()
+
+        Dim t As New DataTable()
+        For Each c In {"id", "sorszam", "eny_osszeg", "uv_osszeg"}
+            t.Columns.Add(c, GetType(Integer))
+        Next
+        For Each c In {"suly", "sulydij", "dij_osszesen"}
+            t.Columns.Add(c, GetType(Double))
+        Next
+        For Each c In {"partnekod", "cimzett_nev", "irszam", "telepules_1", "cim", "OsszTomegText", "ragszamFull", "szolgaltatasok", "ugyfeladat1", "ugyfeladat2", "megjegyzes", "tipus", "tertiveveny_nyomtatva", "cimirat_text"}
+            t.Columns.Add(c, GetType(String))
+        Next
+        Dim sorszam As Integer = 0
+        For Each k In items
+            sorszam += 1
+            Dim vezerId As Integer = k.id
+            Dim osszTomeg As String = ""
+            If DSZ_MOD = "C" AndAlso k.tipus = "V" Then osszTomeg = CStr(If(items.Where(Function(x) x.id_vezer = vezerId).Sum(Function(x) x.suly), 0))
+            Dim szolg As New XmlDocument
+            If Not String.IsNullOrEmpty(k.szolgaltatasok) Then szolg.LoadXml(k.szolgaltatasok)
+            Dim tertiveveny As Boolean = szolg.DocumentElement IsNot Nothing AndAlso szolg.DocumentElement.SelectSingleNode("K_TEV") IsNot Nothing AndAlso Val(szolg.DocumentElement.SelectSingleNode("K_TEV").InnerText) <> 0
+            t.Rows.Add(k.id, sorszam, If(k.eny_osszeg, 0), If(k.uv_osszeg, 0), k.suly, k.sulydij, k.dij_osszesen, k.partnerkod, k.cimzett_nev, k.cimzett_irsz, k.cimzett_telepules_1, k.cimzett_cim,
+                       osszTomeg, AppManager.ragszam_full(IDfj, k.id), AppManager.GetKuldemenySzolgStr(k.szolgaltatasok), k.ugyfeladat1, k.ugyfeladat2, k.megjegyzes, k.tipus,
+                       If(tertiveveny, If(k.tertiveveny_nyomtatva = "I", "Igen", "Nem"), ""), If(k.cimirat_nyomtatva = "I", "Nyomtatva", "Nincs nyomtatva"))
+        Next
+
+        If SortColum.Contains("|") AndAlso t.Columns.Contains(SortColum.Split("|"c)(0)) Then t.DefaultView.Sort = SortColum.Replace("|", " ")
+        If editFind.Text <> "" AndAlso t.Columns.Contains(searchColumn) Then
+            Dim minta As String = System.Text.RegularExpressions.Regex.Replace(editFind.Text.Replace("'", "''"), "[\[\]*%]", "[$0]")
+            t.DefaultView.RowFilter = String.Format("CONVERT([{0}], 'System.String') LIKE '{1}{2}*'", searchColumn, If(cbFind.Checked, "*", ""), minta)
+            ' With no match the whole list stays visible.
+            If t.DefaultView.Count = 0 Then t.DefaultView.RowFilter = ""
+        End If
+
+        dgvKuldemenyek.AutoGenerateColumns = False
+        dgvKuldemenyek.DataSource = t.DefaultView
+        For Each r As DataGridViewRow In dgvKuldemenyek.Rows
+            If frmKuldemenyekMultiCheck.SelectedIDs.Contains(CInt(r.Cells(0).Value)) Then
+                r.DefaultCellStyle.BackColor = Color.GreenYellow
+                r.Cells(1).Style.BackColor = Color.FromArgb(170, 216, 190)
+            End If
+        Next
+        lbRagszDarab.Text = AppManager.RagszamFree("CE") & " db" & vbCrLf & AppManager.RagszamFree("CU") & " db"
+        LockEvents = False
+        dgvKuldemenyek_SelectionChanged(dgvKuldemenyek, New EventArgs)
+    End Sub
+
     Private Sub editFind_TextChanged(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles editFind.TextChanged
         ReloadGrid(True)
     End Sub

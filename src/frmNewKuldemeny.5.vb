@@ -106,6 +106,29 @@ Partial Class frmNewKuldemeny
         Return _IsValid
     End Function
 
+    ''' <summary>
+    ''' Recalculates the fee from the controls and shows it: base fee, extra services, total and, in mode "C", the
+    ''' shipment's total with the other parcels under the same leader. Zeros when no fee can be calculated.
+    ''' </summary>
+    Private Sub VisualCalc()
+        ' ResetForm runs in Load before ResultXml exists, and its resets fire the handlers that call this.
+        If ResultXml Is Nothing OrElse ResultXml.DocumentElement Is Nothing OrElse xmlDijtablazat Is Nothing OrElse DijszamitasInLoad Then Exit Sub
+        Dim alapdij, dij As Integer
+        If DoCalc() Then
+            alapdij = CInt(Val(ResultXml.DocumentElement.SelectSingleNode("alapdij").InnerText))
+            dij = CInt(Val(ResultXml.DocumentElement.SelectSingleNode("dij").InnerText))
+        End If
+        labelAlapdij.Text = alapdij.ToString()
+        labelSzolgdij.Text = (dij - alapdij).ToString()
+        labelOsszesen.Text = dij.ToString()
+        Dim szallitmany As Double = dij
+        If dij > 0 AndAlso MegalapodasRow.dsz_mod.Equals("C") AndAlso IDv > 0 Then
+            Dim sajat As Integer = If(IsNew, 0, CInt(Val(IDk)))
+            szallitmany += If((From k In DbManager.DbContext.kuldemenyek Where k.id_vezer = IDv And k.id <> sajat Select k.dij_osszesen).Sum, 0)
+        End If
+        labelSzallitmanyDij.Text = szallitmany.ToString()
+    End Sub
+
     Private Function DoCalc() As Boolean
         Dim _IsValid As Boolean = False
         Dim sOsszSuly As System.Nullable(Of Integer)

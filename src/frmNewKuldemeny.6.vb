@@ -42,6 +42,15 @@ Partial Friend Class frmNewKuldemeny
         Next C
     End Sub
 
+    ''' <summary>
+    ''' Adds the node to the result XML when it is missing: "" for the e-notification type and address, "0" for the rest.
+    ''' </summary>
+    Private Sub CreateResultNode(ByVal NodeName As String)
+        If ResultXml.DocumentElement.SelectSingleNode(NodeName) Is Nothing Then
+            ResultXml.DocumentElement.AppendChild(ResultXml.CreateElement(NodeName)).InnerText = If(NodeName = "K_EFC_TIPUS" OrElse NodeName = "K_EFC_ADAT", "", "0")
+        End If
+    End Sub
+
     Private Sub BuildResultXML()
         BuildResultXMLFromControlsChild(Me)
         'backward compatibility
