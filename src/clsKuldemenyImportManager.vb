@@ -982,13 +982,16 @@ L0:     MsgBox("Az exportálás nem sikerült!", vbCritical)
             End If
 
             Dim ragszamId As Integer
-            Dim uj As New kuldemenyek With {.feladojegyzekek = feladojegyzek, .tipus = tipus, .cimirat_nyomtatva = "N", .id_vezer = 0,
+            Dim uj As New kuldemenyek With {.tipus = tipus, .cimirat_nyomtatva = "N", .id_vezer = 0,
                 .cimzett_nev = Kuldemeny.Nev, .cimzett_irsz = Kuldemeny.Iranyitoszam, .cimzett_telepules_1 = Kuldemeny.Telepules, .cimzett_cim = Kuldemeny.Cim,
                 .cimzett_email = Kuldemeny.Email, .cimzett_telefon = Kuldemeny.Telefon, .partnerkod = Kuldemeny.Partnerkod,
                 .ugyfeladat1 = Kuldemeny.Ugyfeladat1, .ugyfeladat2 = Kuldemeny.Ugyfeladat2, .megjegyzes = Kuldemeny.Megjegyzes,
                 .szolgaltatasok = x.InnerXml, .suly = Kuldemeny.Tomeg, .sulydij = CInt(x.DocumentElement.SelectSingleNode("alapdij").InnerText),
                 .dij_osszesen = CInt(x.DocumentElement.SelectSingleNode("dij").InnerText), .eny_osszeg = Kuldemeny.Erteknyilvanitas, .uv_osszeg = Kuldemeny.Utanvetel}
             uj.ragszam = AppManager.RagszamGetNext(If(Kuldemeny.Utanvetel > 0, "CU", "CE"), ragszamId, True)
+            ' Saved before it is linked, as frmNewKuldemeny saves an item: the save gives the new id.
+            DbManager_Kuldmenyek.SaveKuldmeny(uj)
+            uj.feladojegyzekek = feladojegyzek
             uj.ragszamok = DbManager.DbContext.ragszamok.First(Function(r) r.id = ragszamId)
             DbManager_Kuldmenyek.SaveKuldmeny(uj)
             tmpKuldemenyek.Add(uj)

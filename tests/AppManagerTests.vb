@@ -4,24 +4,6 @@ Imports appCore
 
 Public Class AppManagerTests
 
-    Private Shared ReadOnly Tarifa As XElement =
-        <dijtablazat>
-            <alapdij><savok>
-                <sav><hatar>50</hatar><dij>300</dij><tobbkuld>0</tobbkuld><AFA>27</AFA></sav>
-                <sav><hatar>500</hatar><dij>500</dij><tobbkuld>0</tobbkuld><AFA>27</AFA></sav>
-                <sav><hatar>2000</hatar><dij>900</dij><tobbkuld>0</tobbkuld><AFA>27</AFA></sav>
-                <sav><hatar>500</hatar><dij>450</dij><tobbkuld>1</tobbkuld><AFA>27</AFA></sav>
-            </savok></alapdij>
-            <kiserocsomag_alap><dij>200</dij><AFA>27</AFA></kiserocsomag_alap>
-            <tobbletszolgaltatasok>
-                <szolg><nev>ALA</nev><dij>100</dij><AFA>27</AFA></szolg>
-                <szolg><nev>ENY</nev><dij>-1</dij><alap><ertek>10000</ertek><dij>200</dij></alap><delta><ertek>5000</ertek><dij>50</dij></delta>
-                    <minimum><dij>-1</dij></minimum><maximum><dij>1000</dij></maximum><AFA>27</AFA></szolg>
-            </tobbletszolgaltatasok>
-            <kisero_tobblet><szolg><nev>ALA</nev><dij>10%</dij><AFA>27</AFA></szolg></kisero_tobblet>
-            <utanvetel><savok><sav><hatar>20000</hatar><dij>400</dij></sav><sav><hatar>100000</hatar><dij>800</dij></sav></savok></utanvetel>
-        </dijtablazat>
-
     Private Shared Function Doc(ByVal x As XElement) As XmlDocument
         Dim d As New XmlDocument
         d.LoadXml(x.ToString())
@@ -131,23 +113,8 @@ Public Class AppManagerTests
         Assert.Equal("", AppManager.DecryptFileToStr(plain, "<FILE_KEY_PRIMARY>"))
 
         NewCompanyDb()
-        Dim ervVeg = Today.AddYears(1).ToString("yyyyMMdd")
-        Dim xml = <irasvedett_adatok>
-                      <ervenyesseg_kezdete><%= Today.ToString("yyyyMMdd") %></ervenyesseg_kezdete>
-                      <ugyfel_adatok><azonosito>12345678</azonosito><nev>Teszt Kft.</nev><iranyitoszam>6720</iranyitoszam><telepules>Szeged</telepules><cim>Fő tér 1.</cim><kulfadoalany>1</kulfadoalany></ugyfel_adatok>
-                      <bankszamla_szamok><szamla><azonosito>SZ1</azonosito><szam>11111111-22222222</szam></szamla></bankszamla_szamok>
-                      <megallapodasok>
-                          <megallapodas><azonosito>M1</azonosito><felvevohelynev>Szeged 1</felvevohelynev><felvevohelyirsz>6720</felvevohelyirsz><orzesiido>5</orzesiido><idogarancia>0</idogarancia>
-                              <dijtipus>C</dijtipus><%= Tarifa %><feladok><felado><nev>Raktár</nev><iranyitoszam>6724</iranyitoszam><telepules>Szeged</telepules><cim>Kikötő u. 2.</cim></felado></feladok></megallapodas>
-                          <megallapodas><azonosito>M2</azonosito><felvevohelynev>Debrecen 1</felvevohelynev><felvevohelyirsz>4024</felvevohelyirsz><orzesiido>10</orzesiido><idogarancia>1</idogarancia><%= Tarifa %></megallapodas>
-                      </megallapodasok>
-                      <ragszamok>
-                          <ragszam_tartomany><kezdo>AB0000001</kezdo><zaro>AB0000100</zaro><tipus>CE</tipus><erv_veg><%= ervVeg %></erv_veg></ragszam_tartomany>
-                          <ragszam_tartomany><kezdo>AB0000101</kezdo><zaro>AB0000150</zaro><tipus>CU</tipus><erv_veg><%= ervVeg %></erv_veg></ragszam_tartomany>
-                      </ragszamok>
-                  </irasvedett_adatok>
         Dim empty As Boolean
-        Assert.True(AppManager.LoadSecureDataXml("<?xml version=""1.0""?>" & xml.ToString(), empty))
+        Assert.True(AppManager.LoadSecureDataXml("<?xml version=""1.0""?>" & VedettAdat().ToString(), empty))
         Assert.False(empty)
         Dim ctx = DbManager.DbContext
         Assert.Equal("I", ctx.irasvedett_adatok.Single().kulfadoalany)
@@ -158,7 +125,7 @@ Public Class AppManagerTests
         Assert.Equal(100, AppManager.RagszamFree("CE"))
         Assert.Equal(50, AppManager.RagszamFree("CU"))
 
-        Using boxes As New MsgBoxes
+        Using boxes As New Ui
             Assert.False(AppManager.LoadSecureDataXml("<?xml version=""1.0""?><irasvedett_adatok><ugyfel_adatok/></irasvedett_adatok>", empty))
             Assert.True(empty)
             Assert.Equal("A betölteni kívánt írásvédett fájl nem tartalmaz megállapodást vagy ragszámtartományt!", boxes.Texts.Single())

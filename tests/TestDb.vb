@@ -1,7 +1,57 @@
+Imports midabex
+Imports appCore
+
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>A fresh company database, copied from the template the way frmLogin makes one, and opened with BuildEntityConnection.</summary>
 Module TestDb
+    Public ReadOnly Tarifa As XElement =
+        <dijtablazat>
+            <alapdij><savok>
+                <sav><hatar>50</hatar><dij>300</dij><tobbkuld>0</tobbkuld><AFA>27</AFA></sav>
+                <sav><hatar>500</hatar><dij>500</dij><tobbkuld>0</tobbkuld><AFA>27</AFA></sav>
+                <sav><hatar>2000</hatar><dij>900</dij><tobbkuld>0</tobbkuld><AFA>27</AFA></sav>
+                <sav><hatar>500</hatar><dij>450</dij><tobbkuld>1</tobbkuld><AFA>27</AFA></sav>
+            </savok></alapdij>
+            <kiserocsomag_alap><dij>200</dij><AFA>27</AFA></kiserocsomag_alap>
+            <tobbletszolgaltatasok>
+                <szolg><nev>ALA</nev><dij>100</dij><AFA>27</AFA></szolg>
+                <szolg><nev>ENY</nev><dij>-1</dij><alap><ertek>10000</ertek><dij>200</dij></alap><delta><ertek>5000</ertek><dij>50</dij></delta>
+                    <minimum><dij>-1</dij></minimum><maximum><dij>1000</dij></maximum><AFA>27</AFA></szolg>
+            </tobbletszolgaltatasok>
+            <kisero_tobblet><szolg><nev>ALA</nev><dij>10%</dij><AFA>27</AFA></szolg></kisero_tobblet>
+            <utanvetel><savok><sav><hatar>20000</hatar><dij>400</dij></sav><sav><hatar>100000</hatar><dij>800</dij></sav></savok></utanvetel>
+        </dijtablazat>
+
+    ''' <summary>Protected data as the post sends it: a customer, an account, two agreements (modes C and D) and two ranges.</summary>
+    Function VedettAdat() As XElement
+        Dim ervVeg = Today.AddYears(1).ToString("yyyyMMdd")
+        Return <irasvedett_adatok>
+                      <ervenyesseg_kezdete><%= Today.ToString("yyyyMMdd") %></ervenyesseg_kezdete>
+                      <ugyfel_adatok><azonosito>12345678</azonosito><nev>Teszt Kft.</nev><iranyitoszam>6720</iranyitoszam><telepules>Szeged</telepules><cim>Fő tér 1.</cim><kulfadoalany>1</kulfadoalany></ugyfel_adatok>
+                      <bankszamla_szamok><szamla><azonosito>SZ1</azonosito><szam>11111111-22222222</szam></szamla></bankszamla_szamok>
+                      <megallapodasok>
+                          <megallapodas><azonosito>M1</azonosito><felvevohelynev>Szeged 1</felvevohelynev><felvevohelyirsz>6720</felvevohelyirsz><orzesiido>5</orzesiido><idogarancia>0</idogarancia>
+                              <dijtipus>C</dijtipus><%= Tarifa %><feladok><felado><nev>Raktár</nev><iranyitoszam>6724</iranyitoszam><telepules>Szeged</telepules><cim>Kikötő u. 2.</cim></felado></feladok></megallapodas>
+                          <megallapodas><azonosito>M2</azonosito><felvevohelynev>Debrecen 1</felvevohelynev><felvevohelyirsz>4024</felvevohelyirsz><orzesiido>10</orzesiido><idogarancia>1</idogarancia><%= Tarifa %></megallapodas>
+                      </megallapodasok>
+                      <ragszamok>
+                          <ragszam_tartomany><kezdo>AB0000001</kezdo><zaro>AB0000100</zaro><tipus>CE</tipus><erv_veg><%= ervVeg %></erv_veg></ragszam_tartomany>
+                          <ragszam_tartomany><kezdo>AB0000101</kezdo><zaro>AB0000150</zaro><tipus>CU</tipus><erv_veg><%= ervVeg %></erv_veg></ragszam_tartomany>
+                      </ragszamok>
+                  </irasvedett_adatok>
+    End Function
+
+    ''' <summary>A company database loaded with VedettAdat behind the gate, and an open list on its agreement of mode D.</summary>
+    Function NewOpenList() As feladojegyzekek
+        NewCompanyDb()
+        AppManager.LoadSecureDataXml("<?xml version=""1.0""?>" & VedettAdat().ToString(), False)
+        Dim ctx = DbManager.DbContext
+        Dim m = ctx.megallapodasok.First(Function(x) x.azonosito = "M2")
+        Return DbManager_FeladoJegyzek.SaveFeladoJegyzek(New feladojegyzekek With {.jegyzeknev = "Teszt", .allapot = "N", .e_jegyzek_allapot = "N",
+            .datum_nyitas = Now, .datum_feladas = Today, .megallapodasok = m, .feladok = ctx.feladok.First(Function(f) f.megallapodasok.id = m.id),
+            .szamlaszamok = ctx.szamlaszamok.First()})
+    End Function
     Private _n As Integer
 
     Function NewCompanyDb() As String
@@ -9,7 +59,7 @@ Module TestDb
         Dim name = String.Format("teszt_{0}_{1}.sdf", Process.GetCurrentProcess().Id, _n)
         Dim dir = My.Application.Info.DirectoryPath
         File.Copy(Path.Combine(dir, "DbSource.dat"), Path.Combine(dir, "adatbazisok", name), True)
-        midabex.DbManager.BuildEntityConnection(name)
+        DbManager.BuildEntityConnection(name)
         Return name
     End Function
 End Module

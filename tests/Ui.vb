@@ -1,0 +1,37 @@
+Imports System.Reflection
+
+''' <summary>
+''' Drives the program's windows from a timer while the code under test holds them open: a window type given to On gets
+''' its action each time it shows; every message box is answered Yes, and its text is kept.
+''' </summary>
+Public Class Ui
+    Implements IDisposable
+
+    Public ReadOnly Texts As New List(Of String)
+    Private ReadOnly _actions As New Dictionary(Of String, Action(Of Form))
+    Private ReadOnly _handled As New HashSet(Of Form)
+    Private WithEvents Timer As New Timer With {.Interval = 50, .Enabled = True}
+
+    Public Sub [On](Of T As Form)(ByVal action As Action(Of T))
+        _actions(GetType(T).Name) = Sub(f) action(CType(f, T))
+    End Sub
+
+    Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer.Tick
+        _handled.RemoveWhere(Function(f) f.IsDisposed OrElse Not f.Visible)
+        For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not _handled.Contains(x)).ToList()
+            Dim name = f.GetType().Name
+            If name = "MessageBoxForm" Then
+                _handled.Add(f)
+                Texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
+                f.DialogResult = DialogResult.Yes
+            ElseIf _actions.ContainsKey(name) Then
+                _handled.Add(f)
+                _actions(name)(f)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Timer.Dispose()
+    End Sub
+End Class
