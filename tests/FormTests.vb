@@ -3,12 +3,6 @@ Imports appCore
 
 Public Class FormTests
 
-    Private Shared ReadOnly Property Forms As midabex.My.MyProject.MyForms
-        Get
-            Return midabex.My.MyProject.Forms
-        End Get
-    End Property
-
     <Fact>
     Sub NewItemWindowShowsTheFeeOfAWeightAndAServiceAndZeroBeyondTheBands()
         Dim fj = NewOpenList()
@@ -36,13 +30,7 @@ Public Class FormTests
     <Fact>
     Sub ItemsWindowListsTheItemsWithTheirFullTrackingNumbers()
         Dim fj = NewOpenList()
-        Dim id As Integer
-        ' Saved first and linked after, as frmNewKuldemeny saves an item.
-        Dim k = DbManager_Kuldmenyek.SaveKuldmeny(New kuldemenyek With {.cimzett_nev = "Kiss Éva", .cimzett_irsz = "6720", .cimzett_telepules_1 = "Szeged", .cimzett_cim = "Fő u. 1.",
-            .uv_osszeg = 1500, .ragszam = AppManager.RagszamGetNext("CU", id), .szolgaltatasok = "<szolgaltatasok><K_TEV>1</K_TEV></szolgaltatasok>", .cimirat_nyomtatva = "N"})
-        k.feladojegyzekek = fj
-        k.ragszamok = DbManager.DbContext.ragszamok.First(Function(r) r.id = id)
-        DbManager_Kuldmenyek.SaveKuldmeny(k)
+        NewItem(fj)
         Dim rows As New List(Of String)
         Using ui As New Ui
             ui.On(Of frmKuldemenyek)(Sub(f)
@@ -53,6 +41,6 @@ Public Class FormTests
                                      End Sub)
             Forms.frmKuldemenyek.MyShow(CObj(fj.id), Nothing)
         End Using
-        Assert.Equal({"Kiss Éva|CU4024AB0000101" & AppManager.GetCdvFromRagszam(101) & "6720001500|TV|Nincs nyomtatva"}, rows.ToArray())
+        Assert.Equal({"Kiss Éva|CU4024AB0000101" & AppManager.GetCdvFromRagszam(101) & "6720001500|TV,UV|Nincs nyomtatva"}, rows.ToArray())
     End Sub
 End Class

@@ -52,6 +52,24 @@ Module TestDb
             .datum_nyitas = Now, .datum_feladas = Today, .megallapodasok = m, .feladok = ctx.feladok.First(Function(f) f.megallapodasok.id = m.id),
             .szamlaszamok = ctx.szamlaszamok.First()})
     End Function
+    ''' <summary>The program's default form instances.</summary>
+    ReadOnly Property Forms As midabex.My.MyProject.MyForms
+        Get
+            Return midabex.My.MyProject.Forms
+        End Get
+    End Property
+
+    ''' <summary>An item with cash on delivery and a return receipt, saved and then linked to the list as frmNewKuldemeny does.</summary>
+    Function NewItem(ByVal fj As feladojegyzekek) As kuldemenyek
+        Dim id As Integer
+        Dim k = DbManager_Kuldmenyek.SaveKuldmeny(New kuldemenyek With {.cimzett_nev = "Kiss Éva", .cimzett_irsz = "6720", .cimzett_telepules_1 = "Szeged", .cimzett_cim = "Fő u. 1.",
+            .suly = 400, .sulydij = 500, .dij_osszesen = 900, .uv_osszeg = 1500, .ragszam = AppManager.RagszamGetNext("CU", id), .cimirat_nyomtatva = "N", .tipus = "D",
+            .szolgaltatasok = "<szolgaltatasok><suly>400</suly><K_TEV>1</K_TEV><K_UV_OSSZEG>1500</K_UV_OSSZEG><K_UV_DIJ>400</K_UV_DIJ><tobbkuld>0</tobbkuld><alapdij>500</alapdij><dij>900</dij></szolgaltatasok>"})
+        k.feladojegyzekek = fj
+        k.ragszamok = DbManager.DbContext.ragszamok.First(Function(r) r.id = id)
+        Return DbManager_Kuldmenyek.SaveKuldmeny(k)
+    End Function
+
     Private _n As Integer
 
     Function NewCompanyDb() As String

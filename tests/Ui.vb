@@ -26,7 +26,9 @@ Public Class Ui
                 f.DialogResult = DialogResult.Yes
             ElseIf _actions.ContainsKey(name) Then
                 _handled.Add(f)
-                _actions(name)(f)
+                ' Run from the message queue, not inside Tick: a window the action opens must not stop this timer.
+                Dim action = _actions(name)
+                f.BeginInvoke(Sub() action(f))
             End If
         Next
     End Sub

@@ -1,0 +1,92 @@
+Imports midabex
+Imports appCore
+
+Public Class FeladojegyzekTests
+
+    Private Shared Function ListRows(ByVal f As frmFeladojegyzek) As List(Of String)
+        Return f.dgvFeladojegyzekek.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("jegyzeknev").Value & "|" & r.Cells("allapot").Value)).ToList()
+    End Function
+
+    <Fact>
+    Sub LoginRefusesAWrongPasswordAndAcceptsTheDefaultOne()
+        Dim name = NewCompanyDb()
+        AppManager.LoadSecureDataXml("<?xml version=""1.0""?>" & VedettAdat().ToString(), False)
+        DbManager.ExecuteStringQuery(String.Format("INSERT INTO databases (azonosito,ceg_nev,file_name,is_default) VALUES('{0}','Teszt Kft.','{0}','0')", name), DbManager.GetConncetion(DbManager.Settings_DataBaseUri))
+        Using ui As New Ui
+            ui.On(Of frmLogin)(Sub(f)
+                                   f.cbCompanys.SelectedValue = name
+                                   f.editPassword.Text = "rossz"
+                                   f.btnOK.PerformClick()
+                                   f.editPassword.Text = "midabex"
+                                   f.btnOK.PerformClick()
+                               End Sub)
+            Assert.Equal(DialogResult.OK, New frmLogin().ShowDialog())
+            Assert.Equal({"A jelszó nem megfelelő!"}, ui.Texts.ToArray())
+        End Using
+    End Sub
+
+    <Fact>
+    Sub NewListAppearsOpenInTheGrid()
+        NewOpenList()
+        Dim rows As List(Of String) = Nothing
+        Using ui As New Ui
+            ui.On(Of frmNewJegyzek)(Sub(n)
+                                        n.txtFeladojegyzekNev.Text = "Teszt 1"
+                                        n.btnOK.PerformClick()
+                                    End Sub)
+            ui.On(Of frmFeladojegyzek)(Sub(f)
+                                           f.btnNew.PerformClick()
+                                           rows = ListRows(f)
+                                           f.Close()
+                                       End Sub)
+            Forms.frmFeladojegyzek.InitFrom()
+            Forms.frmFeladojegyzek.ShowDialog()
+        End Using
+        Assert.Equal({"Teszt 1|Nyitott", "Teszt|Nyitott"}, rows.OrderBy(Function(r) r, StringComparer.Ordinal).ToArray())
+    End Sub
+
+    <Fact>
+    Sub ClosingAListDatesItAndMakesTheElectronicListWhenAsked()
+        Dim fj = NewOpenList()
+        NewItem(fj)
+        Dim dir = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        AppManager.SetConfigData("mentesi_utvonal", dir, True)
+        AppManager.SetConfigData("e-feladojegyzek.tovabbitasimod", "0", True)
+        AppManager.SetConfigData("IS_MAKE_EJEGYZEK_SILENT", "YES", True)
+        Try
+            Using ui As New Ui
+                ui.On(Of frmFeladojegyzek)(Sub(f)
+                                               f.btnLezaras.PerformClick()
+                                               f.Close()
+                                           End Sub)
+                Forms.frmFeladojegyzek.InitFrom()
+                Forms.frmFeladojegyzek.ShowDialog()
+                Assert.Contains("Az elektronikus feladójegyzék elkészült!", ui.Texts)
+            End Using
+        Finally
+            AppManager.SetConfigData("IS_MAKE_EJEGYZEK_SILENT", "NO", True)
+        End Try
+        Assert.Equal("L", fj.allapot)
+        Assert.Equal(Today, fj.datum_zaras.Value.Date)
+        Assert.Single(Directory.GetFiles(dir, "ugyfel.xml", SearchOption.AllDirectories))
+        Assert.Contains("CU4024AB0000101", File.ReadAllText(Directory.GetFiles(dir, "adat.xml", SearchOption.AllDirectories).Single()))
+    End Sub
+
+    <Fact>
+    Sub DeletingAListRemovesItAndItsItems()
+        Dim fj = NewOpenList()
+        NewItem(fj)
+        Using ui As New Ui
+            ui.On(Of frmFeladojegyzek)(Sub(f)
+                                           f.btnDelete.PerformClick()
+                                           f.Close()
+                                       End Sub)
+            Forms.frmFeladojegyzek.InitFrom()
+            Forms.frmFeladojegyzek.ShowDialog()
+            Assert.Equal({"Biztosan törli a feladójegyzéket a küldeményeivel együtt?"}, ui.Texts.ToArray())
+        End Using
+        Assert.Equal(0, DbManager.DbContext.feladojegyzekek.Count())
+        Assert.Equal(0, DbManager.DbContext.kuldemenyek.Count())
+    End Sub
+End Class
