@@ -325,10 +325,10 @@ Partial Friend Class frmNewKuldemeny
             Case Else
                 cbK_AA.Enabled = True
                 cbK_SKZ.Enabled = True
-                ' flagDUSZO is a bit set: 2 enables DU and 1 enables MSZ, e.g. 3 enables both, 0
-                ' neither.
-                cbK_DU.Enabled = ((flagDUSZO And 2) = 2)
-                cbK_MSZ.Enabled = ((flagDUSZO And 1) = 1)
+                ' flagDUSZO is a bit set: 1 enables DU and 2 enables MSZ, as in CheckCimzett, e.g. 3
+                ' enables both, 0 neither.
+                cbK_DU.Enabled = ((flagDUSZO And 1) = 1)
+                cbK_MSZ.Enabled = ((flagDUSZO And 2) = 2)
                 cbK_BER.Enabled = True
                 cbK_UK.Enabled = True
                 cbK_EFC.Enabled = True

@@ -52,6 +52,7 @@ Partial Friend Class frmSettingsEMail
 
         editUser.Text = AppManager.GetConfigData("SMTP_USER", False)
         editPass.Text = AppManager.GetConfigData("SMTP_PASS", False)
+        cbSsl.Checked = AppManager.GetConfigData("SMTP_SSL", False) = "YES"
 
     End Sub
 

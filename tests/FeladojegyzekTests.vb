@@ -20,7 +20,9 @@ Public Class FeladojegyzekTests
                                    f.editPassword.Text = "midabex"
                                    f.btnOK.PerformClick()
                                End Sub)
-            Assert.Equal(DialogResult.OK, New frmLogin().ShowDialog())
+            Using login As New frmLogin
+                Assert.Equal(DialogResult.OK, login.ShowDialog())
+            End Using
             Assert.Equal({"A jelszó nem megfelelő!"}, ui.Texts.ToArray())
         End Using
     End Sub

@@ -33,7 +33,14 @@ Public Class Ui
         Next
     End Sub
 
+    ''' <summary>Disposes the program's default form instances too: left to the finalizer, a form's disposal fails on
+    ''' Mono once its fonts are gone, and that ends the test run.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
         Timer.Dispose()
+        Dim forms = midabex.My.MyProject.Forms
+        For Each p In forms.GetType().GetProperties().Where(Function(x) GetType(Form).IsAssignableFrom(x.PropertyType) AndAlso x.CanWrite)
+            Dim f = forms.GetType().GetField("m_" & p.Name, BindingFlags.Public Or BindingFlags.NonPublic Or BindingFlags.Instance)
+            If f IsNot Nothing AndAlso f.GetValue(forms) IsNot Nothing Then p.SetValue(forms, Nothing)
+        Next
     End Sub
 End Class
