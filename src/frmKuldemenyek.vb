@@ -184,7 +184,7 @@ Friend Class frmKuldemenyek
                         ' Remembers a row this one points to through id_vezer, when that row is
                         ' neither itself nor selected. It is rechecked after the deletions,
                         ' because losing a dependant can change its fee.
-                        If Not vezerId = kld.id And vezerId > 0 And Not AppManager.IsValid(CStr(vezerId), GetCheckedItems()) Then
+                        If Not vezerId = kld.id And vezerId > 0 And Not GetCheckedItems().Split(","c).Contains(CStr(vezerId)) Then
                             o = DbManager.DbContext.kuldemenyek.First(Function(x) x.id = vezerId)
 
                             If LogikaiKuzdemenyek.Contains(o) = False And kuldemenyList.Contains(o) = False Then
@@ -213,7 +213,7 @@ Friend Class frmKuldemenyek
 
                     For Each LogiaKuld In LogikaiKuzdemenyek
 
-                        If Not AppManager.IsValid(LogiaKuld.id, GetCheckedItems()) Then
+                        If Not GetCheckedItems().Split(","c).Contains(CStr(LogiaKuld.id)) Then
 
                             If AppManager.CheckVezercsomag(LogiaKuld.id, frmNewKuldemeny.xmlDijtablazat, False) Then
                                 DbVezerCsomagokUjszamolas = IIf(String.IsNullOrEmpty(DbVezerCsomagokUjszamolas), DbVezerCsomagokUjszamolas & LogiaKuld.id, DbVezerCsomagokUjszamolas & "," & LogiaKuld.id)

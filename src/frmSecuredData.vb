@@ -221,14 +221,14 @@ Friend Class frmSecuredData
                     maximumErtek = xnoder.SelectSingleNode("maximum/dij").InnerText
                     tableBodyElem2 = tableBodyElem2 & "<tr><td>" & xnoder.SelectSingleNode("nev").InnerText & "</td><td>" & _
                             "Alapdíj: " & alapErtek & " Ft-ig " & _
-                                            AppManager.RegExText("\d+", alapDij, -1) & IIf(AppManager.IsValid("\%", alapDij), " %", " Ft") & _
+                                            AppManager.RegExText("\d+", alapDij, -1) & IIf(AppManager.IsValid(alapDij, "\%"), " %", " Ft") & _
                                             "<br>" & _
                                             " + " & deltaErtek & " Ft-onként " & _
-                                            AppManager.RegExText("\d+", deltaDij, -1) & IIf(AppManager.IsValid("\%", deltaDij), " %", " Ft") & _
+                                            AppManager.RegExText("\d+", deltaDij, -1) & IIf(AppManager.IsValid(deltaDij, "\%"), " %", " Ft") & _
                                             "<br>" & _
-                                            "minimum: " & IIf(minimumErtek = "-1", "-", AppManager.RegExText("\d+", minimumErtek, -1) & IIf(AppManager.IsValid("\%", minimumErtek), " %", " Ft")) & _
+                                            "minimum: " & IIf(minimumErtek = "-1", "-", AppManager.RegExText("\d+", minimumErtek, -1) & IIf(AppManager.IsValid(minimumErtek, "\%"), " %", " Ft")) & _
                                             "<br>" & _
-                                            "maximum: " & IIf(maximumErtek = "-1", "-", AppManager.RegExText("\d+", maximumErtek, -1) & IIf(AppManager.IsValid("\%", maximumErtek), " %", " Ft")) & "</td>"
+                                            "maximum: " & IIf(maximumErtek = "-1", "-", AppManager.RegExText("\d+", maximumErtek, -1) & IIf(AppManager.IsValid(maximumErtek, "\%"), " %", " Ft")) & "</td>"
                 End If
             Next
             tobbletszlg = tableBodyElem2
@@ -243,7 +243,7 @@ Friend Class frmSecuredData
                 For Each xnoderk In xNode
                     dijertek3 = xnoderk.SelectSingleNode("dij").InnerText
                     If dijertek3 <> "-1" Then
-                        tableBodyElemk = tableBodyElemk & "<tr><td>" & xnoderk.SelectSingleNode("nev").InnerText & "</td><td style=""text-align:right"">" & AppManager.RegExText("\d+", dijertek3, -1) & IIf(AppManager.IsValid("\%", dijertek3), " %", " Ft") & "</td>"
+                        tableBodyElemk = tableBodyElemk & "<tr><td>" & xnoderk.SelectSingleNode("nev").InnerText & "</td><td style=""text-align:right"">" & AppManager.RegExText("\d+", dijertek3, -1) & IIf(AppManager.IsValid(dijertek3, "\%"), " %", " Ft") & "</td>"
                     Else
                         Dim alapErtek, alapDij, deltaErtek, deltaDij, minimumErtek, maximumErtek As String
                         alapErtek = xnoderk.SelectSingleNode("alap/ertek").InnerText
@@ -254,14 +254,14 @@ Friend Class frmSecuredData
                         maximumErtek = xnoderk.SelectSingleNode("maximum/dij").InnerText
                         tableBodyElemk = tableBodyElemk & "<tr><td>" & xnoderk.SelectSingleNode("nev").InnerText & "</td><td>" & _
                                 "Alapdíj: " & alapErtek & " Ft-ig " & _
-                                                AppManager.RegExText("\d+", alapDij, -1) & IIf(AppManager.IsValid("\%", alapDij), " %", " Ft") & _
+                                                AppManager.RegExText("\d+", alapDij, -1) & IIf(AppManager.IsValid(alapDij, "\%"), " %", " Ft") & _
                                                 "<br>" & _
                                                 " + " & deltaErtek & " Ft-onként " & _
-                                                AppManager.RegExText("\d+", deltaDij, -1) & IIf(AppManager.IsValid("\%", deltaDij), " %", " Ft") & _
+                                                AppManager.RegExText("\d+", deltaDij, -1) & IIf(AppManager.IsValid(deltaDij, "\%"), " %", " Ft") & _
                                                 "<br>" & _
-                                                "minimum: " & IIf(minimumErtek = "-1", "-", AppManager.RegExText("\d+", minimumErtek, -1) & IIf(AppManager.IsValid("\%", minimumErtek), " %", " Ft")) & _
+                                                "minimum: " & IIf(minimumErtek = "-1", "-", AppManager.RegExText("\d+", minimumErtek, -1) & IIf(AppManager.IsValid(minimumErtek, "\%"), " %", " Ft")) & _
                                                 "<br>" & _
-                                                "maximum: " & IIf(maximumErtek = "-1", "-", AppManager.RegExText("\d+", maximumErtek, -1) & IIf(AppManager.IsValid("\%", maximumErtek), " %", " Ft")) & "</td>"
+                                                "maximum: " & IIf(maximumErtek = "-1", "-", AppManager.RegExText("\d+", maximumErtek, -1) & IIf(AppManager.IsValid(maximumErtek, "\%"), " %", " Ft")) & "</td>"
                     End If
                 Next
                 kiserocsomag_tobbletszlg = tableBodyElemk

@@ -17,7 +17,7 @@ Module TestDb
             <tobbletszolgaltatasok>
                 <szolg><nev>ALA</nev><dij>100</dij><AFA>27</AFA></szolg>
                 <szolg><nev>ENY</nev><dij>-1</dij><alap><ertek>10000</ertek><dij>200</dij></alap><delta><ertek>5000</ertek><dij>50</dij></delta>
-                    <minimum><dij>-1</dij></minimum><maximum><dij>1000</dij></maximum><AFA>27</AFA></szolg>
+                    <minimum><dij>1%</dij></minimum><maximum><dij>1000</dij></maximum><AFA>27</AFA></szolg>
             </tobbletszolgaltatasok>
             <kisero_tobblet><szolg><nev>ALA</nev><dij>10%</dij><AFA>27</AFA></szolg></kisero_tobblet>
             <utanvetel><savok><sav><hatar>20000</hatar><dij>400</dij></sav><sav><hatar>100000</hatar><dij>800</dij></sav></savok></utanvetel>
@@ -42,12 +42,12 @@ Module TestDb
                   </irasvedett_adatok>
     End Function
 
-    ''' <summary>A company database loaded with VedettAdat behind the gate, and an open list on its agreement of mode D.</summary>
-    Function NewOpenList() As feladojegyzekek
+    ''' <summary>A company database loaded with VedettAdat behind the gate, and an open list on an agreement (M2: mode D, M1: mode C).</summary>
+    Function NewOpenList(Optional ByVal megallapodas As String = "M2") As feladojegyzekek
         NewCompanyDb()
         AppManager.LoadSecureDataXml("<?xml version=""1.0""?>" & VedettAdat().ToString(), False)
         Dim ctx = DbManager.DbContext
-        Dim m = ctx.megallapodasok.First(Function(x) x.azonosito = "M2")
+        Dim m = ctx.megallapodasok.First(Function(x) x.azonosito = megallapodas)
         Return DbManager_FeladoJegyzek.SaveFeladoJegyzek(New feladojegyzekek With {.jegyzeknev = "Teszt", .allapot = "N", .e_jegyzek_allapot = "N",
             .datum_nyitas = Now, .datum_feladas = Today, .megallapodasok = m, .feladok = ctx.feladok.First(Function(f) f.megallapodasok.id = m.id),
             .szamlaszamok = ctx.szamlaszamok.First()})
