@@ -1,7 +1,7 @@
 Imports midabex
 Imports appCore
 
-''' <summary>Jobs that gave a wrong result through a slip in the first commit.</summary>
+''' <summary>The jobs that the first commit's slips touch (issue 7).</summary>
 Public Class SlipTests
 
     <Fact>
@@ -76,5 +76,33 @@ Public Class SlipTests
             Forms.frmNewKuldemeny.MyShow(fjId, "", True, Nothing)
         End Using
         Assert.Equal({True, False}, enabled)
+    End Sub
+    ''' <summary>frmModKuldemenyek's K_UV_OSSZEG tag misses frmNewKuldemeny's Case "K_UV", but the general branch copies the
+    ''' amount and the items still move to the CU range: that slip gives no wrong result here and stays.</summary>
+    <Fact>
+    Sub BulkCashOnDeliveryMovesTheItemsToTheCuRange()
+        Dim fj = NewOpenList()
+        Dim ids = {NewItem(fj, 0).id, NewItem(fj, 0).id}
+        Forms.frmKuldemenyekMultiCheck.SelectedIDs.Clear()
+        Forms.frmKuldemenyekMultiCheck.SelectedIDs.AddRange(ids)
+        Using ui As New Ui
+            ui.On(Of frmKuldemenyek)(Sub(f)
+                                         f.btnModify.PerformClick()
+                                         f.Close()
+                                     End Sub)
+            ui.On(Of frmNewKuldemeny)(Sub(f)
+                                          f.cbK_UV.CheckState = CheckState.Checked
+                                          f.editK_UV.Text = "2000"
+                                          f.btnOK.PerformClick()
+                                      End Sub)
+            ui.On(Of frmModKuldemenyek)(Sub(f)
+                                            f.cbK_UV.CheckState = CheckState.Checked
+                                            f.btnOK.PerformClick()
+                                        End Sub)
+            Forms.frmKuldemenyek.MyShow(CObj(fj.id), Nothing)
+        End Using
+        Forms.frmKuldemenyekMultiCheck.SelectedIDs.Clear()
+        Dim items = DbManager_Kuldmenyek.ListKuldemenyekByIDs(String.Join(",", ids))
+        Assert.Equal({"CU", "CU"}, items.Select(Function(k) k.ragszamok.tipus).ToArray())
     End Sub
 End Class
