@@ -91,4 +91,38 @@ Public Class FeladojegyzekTests
         Assert.Equal(0, DbManager.DbContext.feladojegyzekek.Count())
         Assert.Equal(0, DbManager.DbContext.kuldemenyek.Count())
     End Sub
+    <Fact>
+    Sub MainMenuOpensEachOfItsWindowsAfterLogin()
+        Dim name = NewCompanyDb()
+        AppManager.LoadSecureDataXml("<?xml version=""1.0""?>" & VedettAdat().ToString(), False)
+        DbManager.ExecuteStringQuery(String.Format("INSERT INTO databases (azonosito,ceg_nev,file_name,is_default) VALUES('{0}','Teszt Kft.','{0}','0')", name), DbManager.GetConncetion(DbManager.Settings_DataBaseUri))
+        Dim opened As New List(Of String)
+        Using ui As New Ui
+            Dim close = Sub(f As Form)
+                            opened.Add(f.Name)
+                            f.Close()
+                        End Sub
+            ui.On(Of frmFeladojegyzek)(close)
+            ui.On(Of frmPartnerek)(close)
+            ui.On(Of frmSecuredData)(close)
+            ui.On(Of frmSettings)(close)
+            ui.On(Of frmBackup)(close)
+            ui.On(Of frmPassword)(close)
+            ' The main window is driven once the login behind its Load has passed.
+            ui.On(Of frmLogin)(Sub(f)
+                                   f.cbCompanys.SelectedValue = name
+                                   f.editPassword.Text = "midabex"
+                                   f.btnOK.PerformClick()
+                                   ui.On(Of frmMain)(Sub(m)
+                                                         For Each b In {m.btnFeladojegyzek, m.btnPartnerek, m.btnSecuredData, m.btnSettings, m.btnBackup, m.btnChPass}
+                                                             b.PerformClick()
+                                                         Next
+                                                         m.Close()
+                                                     End Sub)
+                               End Sub)
+            Forms.frmMain.ShowDialog()
+            Assert.Empty(ui.Texts)
+        End Using
+        Assert.Equal({"frmFeladojegyzek", "frmPartnerek", "frmSecuredData", "frmSettings", "frmBackup", "frmPassword"}, opened.ToArray())
+    End Sub
 End Class

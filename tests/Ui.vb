@@ -12,6 +12,15 @@ Public Class Ui
     Private ReadOnly _handled As New HashSet(Of Form)
     Private WithEvents Timer As New Timer With {.Interval = 50, .Enabled = True}
 
+    Public Sub New()
+        AddHandler Application.ThreadException, AddressOf Failed
+    End Sub
+
+    ''' <summary>An exception in a window's handler is kept among the texts instead of stopping the run in a dialog.</summary>
+    Private Sub Failed(ByVal sender As Object, ByVal e As Threading.ThreadExceptionEventArgs)
+        Texts.Add(e.Exception.ToString())
+    End Sub
+
     Public Sub [On](Of T As Form)(ByVal action As Action(Of T))
         _actions(GetType(T).Name) = Sub(f) action(CType(f, T))
     End Sub
@@ -36,6 +45,7 @@ Public Class Ui
     ''' <summary>Disposes the program's default form instances too: left to the finalizer, a form's disposal fails on
     ''' Mono once its fonts are gone, and that ends the test run.</summary>
     Public Sub Dispose() Implements IDisposable.Dispose
+        RemoveHandler Application.ThreadException, AddressOf Failed
         Timer.Dispose()
         Dim forms = midabex.My.MyProject.Forms
         For Each p In forms.GetType().GetProperties().Where(Function(x) GetType(Form).IsAssignableFrom(x.PropertyType) AndAlso x.CanWrite)
