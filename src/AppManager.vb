@@ -348,11 +348,12 @@ Namespace Global.appCore
         ''' <summary>Lists the items whose label must be printed again, and prints them when the user agrees.</summary>
         Public Sub CimiratokUjranyomtatasa(ByVal kuldemenyek As Collection, ByVal owner As Form)
             If kuldemenyek Is Nothing OrElse kuldemenyek.Count = 0 Then Return
-            Dim dlg As New frmCimratUjranyomtatasBanErintettKuldemenyek With {.CimiratNyomtatasbanErintettKuldemenyek = kuldemenyek}
-            dlg.ShowDialog(owner)
-            If dlg.Result = MsgBoxResult.Yes Then
-                midabex.My.Forms.frmCimiratnyomtatas.MyShow(String.Join(",", kuldemenyek.Cast(Of clsKuldemeny)().Select(Function(x) CStr(x.RekordAzonosito))), owner)
-            End If
+            Using dlg As New frmCimratUjranyomtatasBanErintettKuldemenyek With {.CimiratNyomtatasbanErintettKuldemenyek = kuldemenyek}
+                dlg.ShowDialog(owner)
+                If dlg.Result = MsgBoxResult.Yes Then
+                    midabex.My.Forms.frmCimiratnyomtatas.MyShow(String.Join(",", kuldemenyek.Cast(Of clsKuldemeny)().Select(Function(x) CStr(x.RekordAzonosito))), owner)
+                End If
+            End Using
         End Sub
 
         ''' <summary>The selected services as the short codes the import accepts, joined by ",".</summary>
