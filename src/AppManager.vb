@@ -52,18 +52,12 @@ Namespace Global.appCore
                     DbManager.CreateSqlCeCommand("ALTER TABLE kuldemenyek ADD tertiveveny_nyomtatva NCHAR(1) NOT NULL DEFAULT ' '", DbManager.GetConncetion(DbManager.CurrentDataBaseUri))
                 End If
                 For Each kulcs In {"cimirat_x", "cimirat_y", "cimirat_eltol"}
-                    If GetCompanyValue(kulcs) = "" Then SetConfigData(kulcs, "0", False)
+                    If GetConfigData(kulcs) = "" Then SetConfigData(kulcs, "0", False)
                 Next
                 SetConfigData("DB_VERSION", version, False)
             Next
             DbManager.CurrentDataBaseUri = uri
         End Sub
-
-        ''' <summary>The company database's value of the key, "" when missing.</summary>
-        Private Function GetCompanyValue(ByVal kulcs As String) As String
-            Dim t = DbManager.ExecuteStringQuery(String.Format("SELECT ertek FROM beallitasok WHERE kulcs = '{0}'", kulcs.Replace("'", "''")))
-            Return If(t.Rows.Count > 0 AndAlso t.Rows(0)("ertek") IsNot DBNull.Value, CStr(t.Rows(0)("ertek")), "")
-        End Function
 
         ''' <summary>The file decrypted with the key (hex text or raw bytes), cut at the first U+0000; "" when it cannot be.</summary>
         Public Function DecryptFileToStr(ByVal fileName As String, ByVal key As String) As String
