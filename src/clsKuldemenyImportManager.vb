@@ -1006,8 +1006,8 @@ L0:     MsgBox("Az exportálás nem sikerült!", vbCritical)
                     ' The leader is priced again on the shipment's new total weight.
                     If AppManager.CheckVezercsomag(Kuldemeny.VezerAzonosito, DijtablazatXML, False) Then CimiratraVar(CimiratValtozasbanErintettKuldemenyek, Kuldemeny.VezerAzonosito)
                 Case "D"
-                    If elozo IsNot Nothing AndAlso Val(XmlOf(elozo).DocumentElement.SelectSingleNode("tobbkuld").InnerText) = 0 Then
-                        Dim ex = XmlOf(elozo)
+                    Dim ex = If(elozo Is Nothing, Nothing, XmlOf(elozo))
+                    If ex IsNot Nothing AndAlso Val(ex.DocumentElement.SelectSingleNode("tobbkuld").InnerText) = 0 Then
                         ex.DocumentElement.SelectSingleNode("tobbkuld").InnerText = "1"
                         AppManager.ReCalcDij(ex, DijtablazatXML, "D")
                         elozo.szolgaltatasok = ex.InnerXml
