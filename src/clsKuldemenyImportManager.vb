@@ -766,7 +766,7 @@ L0:     MsgBox("Az exportálás nem sikerült!", vbCritical)
             RowIndex = 0
 
             Do Until EOF(lInputFile)
-                strLine = LineInput(lInputFile)
+                strLine = LineInput(lInputFile).TrimStart(ChrW(&HFEFF))
                 ' Empty lines are skipped, including the blank line ExportCSV writes after each
                 ' row.
                 If strLine <> "" Then

@@ -423,7 +423,8 @@ ErrorRutin:
 
         RekordSzam = 0
         Do Until EOF(CSVFile)
-            txtsor = LineInput(CSVFile)
+            ' A byte-order mark (Encoding.Default writes one on Mono) is not part of the first field.
+            txtsor = LineInput(CSVFile).TrimStart(ChrW(&HFEFF))
             If txtsor <> "" Then
 
                 ' These characters are removed from the whole line, including inside values, so

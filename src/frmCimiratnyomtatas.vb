@@ -63,6 +63,7 @@ Friend Class frmCimiratnyomtatas
   End Sub
 
 	Private Sub btn_kilep_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btn_kilep.Click
+		Me.Close()
 		Me.Dispose()
 	End Sub
 

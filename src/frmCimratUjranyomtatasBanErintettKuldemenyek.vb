@@ -22,15 +22,15 @@ Friend Class frmCimratUjranyomtatasBanErintettKuldemenyek
 	Private Sub Igen_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Igen.Click
 
 		Result = MsgBoxResult.Yes
-		' Hide keeps Result readable after the dialog returns.
-		Hide()
+		' Closing a modal dialog does not dispose it, so Result stays readable after the dialog returns.
+		Close()
 
 	End Sub
 
 	Private Sub Nem_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Nem.Click
 
 		Result = MsgBoxResult.No
-		Hide()
+		Close()
 
 	End Sub
 

@@ -104,6 +104,7 @@ Friend Class frmImportalandoKuldemenyekModositasa
 
         Dim isError As Boolean = False
         For Each sor As DataGridViewRow In KuldemenyTabla.Rows
+            sor.DefaultCellStyle = New DataGridViewCellStyle(sor.DefaultCellStyle)
             ' Same index + 1 mapping as elsewhere. Red marks an error, yellow a warning and lime a
             ' clean record. Only the first erroneous row is selected and has its message shown.
             If KuldemenyImportManager.ImportalandoKuldemenyek(sor.Index + 1).ImportalasErrorMessage <> "" Then

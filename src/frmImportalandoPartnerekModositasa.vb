@@ -58,6 +58,7 @@ Friend Class frmImportalandoPartnerekModositasa
         'Hibák színezése
         MarVoltHiba = False
         For Each sor As DataGridViewRow In ParnerekTabla.Rows
+            sor.DefaultCellStyle = New DataGridViewCellStyle(sor.DefaultCellStyle)
             ' The partner list is read from position 1 here, so grid row index + 1 is its matching
             ' item. This holds only while grid rows stay in list order, since the grid is never
             ' sorted or filtered.

@@ -8,12 +8,12 @@ Friend Class frmInputDialog
 	
 	Private Sub CancelButton_Renamed_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CancelButton_Renamed.Click
 		Response = MsgBoxResult.Cancel
-		' The form is hidden, not closed, so Response and Value stay readable afterwards.
-		Me.Hide()
+		' Closing a modal dialog does not dispose it, so Response and Value stay readable afterwards.
+		Me.Close()
 	End Sub
 	
 	Private Sub OKButton_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles OKButton.Click
 		Response = MsgBoxResult.Ok
-		Me.Hide()
+		Me.Close()
 	End Sub
 End Class

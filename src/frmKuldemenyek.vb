@@ -461,7 +461,8 @@ Friend Class frmKuldemenyek
     ''' </summary>
     Private Sub ReloadGrid(ByVal bFromDb As Boolean)
         LockEvents = True
-        Dim searchColumn As String = If(dgvKuldemenyek.SelectedCells.Count > 0, dgvKuldemenyek.Columns(dgvKuldemenyek.SelectedCells(0).ColumnIndex).DataPropertyName, "cimzett_nev")
+        Dim searchIndex As Integer = If(dgvKuldemenyek.SelectedCells.Count > 0, dgvKuldemenyek.SelectedCells(0).ColumnIndex, dgvKuldemenyek.Columns("Nev").Index)
+        Dim searchColumn As String = dgvKuldemenyek.Columns(searchIndex).DataPropertyName
         fjRow = DbManager_FeladoJegyzek.GetFeladoJegyzekById(IDfj)
         If Not fjRow.megallapodasokReference.IsLoaded Then fjRow.megallapodasokReference.Load()
         DSZ_MOD = fjRow.megallapodasok.dsz_mod
@@ -504,8 +505,11 @@ Friend Class frmKuldemenyek
 
         dgvKuldemenyek.AutoGenerateColumns = False
         dgvKuldemenyek.DataSource = t.DefaultView
+        ' Binding makes the first column current; the search stays in the column the user chose.
+        If dgvKuldemenyek.Rows.Count > 0 Then dgvKuldemenyek.CurrentCell = dgvKuldemenyek.Rows(0).Cells(searchIndex)
         For Each r As DataGridViewRow In dgvKuldemenyek.Rows
             If frmKuldemenyekMultiCheck.SelectedIDs.Contains(CInt(r.Cells(0).Value)) Then
+                r.DefaultCellStyle = New DataGridViewCellStyle(r.DefaultCellStyle)
                 r.DefaultCellStyle.BackColor = Color.GreenYellow
                 r.Cells(1).Style.BackColor = Color.FromArgb(170, 216, 190)
             End If

@@ -102,6 +102,8 @@ Friend Class frmKuldemenyekMultiCheck
 
   Sub RowSelect(ByRef row As DataGridViewRow, ByVal isSelect As Boolean)
 
+    ' Rows bound from a data source may share one style; each coloured row gets its own.
+    row.DefaultCellStyle = New DataGridViewCellStyle(row.DefaultCellStyle)
     If isSelect = True Then
       row.Selected = True
       row.DefaultCellStyle.BackColor = Color.GreenYellow
@@ -111,7 +113,7 @@ Friend Class frmKuldemenyekMultiCheck
     Else
       row.DefaultCellStyle.BackColor = Color.White
       row.Cells(1).Style.BackColor = Color.FromArgb(170, 216, 190)
-      row.Selected = True
+      row.Selected = False
       If SelectedIDs IsNot Nothing And SelectedIDs.Contains(CInt(row.Cells(0).Value)) Then SelectedIDs.Remove(CInt(row.Cells(0).Value))
     End If
 

@@ -22,6 +22,7 @@ Friend Class frmNewPartner
                                 ByVal eventArgs As System.EventArgs) _
                                 Handles btnCancel.Click
         DialogResult = Windows.Forms.DialogResult.Cancel
+        Me.Close()
         Me.Dispose()
     End Sub
 	Private Sub btnOK_Click(ByVal eventSender As System.Object, _
@@ -147,6 +148,7 @@ Friend Class frmNewPartner
             End If
             ' Set before Dispose because MyShow returns Me.DialogResult after ShowDialog.
             DialogResult = Windows.Forms.DialogResult.OK
+            Me.Close()
             Me.Dispose()
         End If
 

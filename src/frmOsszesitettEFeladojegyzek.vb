@@ -23,7 +23,6 @@ Friend Class frmOsszesitettEFeladojegyzek
 		
 		' Bezárjuk az űrlapot
         Me.DialogResult = System.Windows.Forms.DialogResult.No
-		Me.Hide()
 		
 	End Sub
 	
@@ -31,7 +30,6 @@ Friend Class frmOsszesitettEFeladojegyzek
 		
 		' Bezárjuk az űrlapot
         Me.DialogResult = System.Windows.Forms.DialogResult.Yes
-		Me.Hide()
 		
 	End Sub
 End Class

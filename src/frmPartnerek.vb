@@ -146,7 +146,7 @@ Friend Class frmPartnerek
     If partnerList.Count <> 0 And Not String.IsNullOrEmpty(editFind.Text) Then ReloadGrid(partnerList)
 
     If dgvPartnerek.RowCount > 0 Then
-      dgvPartnerek.Rows(0).Cells(colIndex).Selected = True
+      dgvPartnerek.CurrentCell = dgvPartnerek.Rows(0).Cells(colIndex)
     End If
 
   End Sub

@@ -42,11 +42,11 @@ Friend Class frmTelepulesValasztas
         mIranyitoszam = talalat(0).irsz
         mTelepules = talalat(0).telepules
         Result = MsgBoxResult.Ok
-        Me.Hide()
+        Me.Close()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnCancel.Click
         Result = MsgBoxResult.Cancel
-        Me.Hide()
+        Me.Close()
     End Sub
 End Class

@@ -22,6 +22,7 @@ Public Class frmTertivevenynyomtatas
     End Sub
 
     Private Sub btn_kilep_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn_kilep.Click
+        Close()
         Dispose()
     End Sub
 

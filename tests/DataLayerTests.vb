@@ -66,10 +66,31 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
-    Sub SearchDateRangeMatchesAnItemPostedThatDay()
-        NewListWithItems(Today.AddHours(10))
-        Dim q = "SELECT kuldemenyek.cimzett_nev FROM feladojegyzekek RIGHT JOIN kuldemenyek ON feladojegyzekek.id = kuldemenyek.id_feladojegyzek WHERE (feladojegyzekek.datum_feladas <= '{0} 23:59:59') AND (feladojegyzekek.datum_feladas >= '{1} 00:00:00')"
-        Assert.Equal(2, DbManager.ExecuteStringQuery(String.Format(q, Today.ToString("MM/dd/yyy"), Today.ToString("MM/dd/yyy"))).Rows.Count)
-        Assert.Equal(0, DbManager.ExecuteStringQuery(String.Format(q, Today.AddDays(-1).ToString("MM/dd/yyy"), Today.AddDays(-1).ToString("MM/dd/yyy"))).Rows.Count)
+    Sub SearchFindsItemsByNameAndDateRangeAndExportsThem()
+        NewItem(NewOpenList())
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".csv")
+        Dim hits As New List(Of String)
+        Using ui As New Ui
+            ui.Files.Enqueue(file)
+            ui.On(Of frmKereses)(Sub(f)
+                                     f.KeresendoSzovegEgyszeruKereses.Text = "kiss"
+                                     f.EgyszeruKeresesInditasa.PerformClick()
+                                     hits.Add(f.TalalatokSzama.Text)
+                                     f.Datumtol.Value = Today.AddDays(-2)
+                                     f.Datumig.Value = Today.AddDays(-1)
+                                     f.EgyszeruKeresesInditasa.PerformClick()
+                                     hits.Add(f.TalalatokSzama.Text)
+                                     f.Datumig.Value = Today
+                                     f.EgyszeruKeresesInditasa.PerformClick()
+                                     f.Export.PerformClick()
+                                     f.Close()
+                                 End Sub)
+            Using f As New frmKereses
+                f.ShowDialog()
+            End Using
+            Assert.Equal({"Az exportálás megtörtént."}, ui.Texts.ToArray())
+        End Using
+        Assert.Equal({"Találatok száma : 1", "Találatok száma : 0"}, hits.ToArray())
+        Assert.Contains("""Kiss Éva"";""6720""", IO.File.ReadAllText(file))
     End Sub
 End Class

@@ -8,6 +8,8 @@ Public Class Ui
     Implements IDisposable
 
     Public ReadOnly Texts As New List(Of String)
+    ''' <summary>The paths that the next file dialogs are answered with, in turn.</summary>
+    Public ReadOnly Files As New Queue(Of String)
     Private ReadOnly _actions As New Dictionary(Of String, Action(Of Form))
     Private ReadOnly _handled As New HashSet(Of Form)
     Private WithEvents Timer As New Timer With {.Interval = 50, .Enabled = True}
@@ -33,13 +35,36 @@ Public Class Ui
                 _handled.Add(f)
                 Texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = DialogResult.Yes
+            ElseIf name = "DialogForm" AndAlso Files.Count > 0 Then
+                _handled.Add(f)
+                f.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = Files.Dequeue()
+                f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
             ElseIf _actions.ContainsKey(name) Then
                 _handled.Add(f)
-                ' Run from the message queue, not inside Tick: a window the action opens must not stop this timer.
+                ' Run from the message queue, not inside Tick: a window the action opens must not stop this timer. A window
+                ' whose action fails is closed, so that the test goes on to its asserts.
                 Dim action = _actions(name)
-                f.BeginInvoke(Sub() action(f))
+                f.BeginInvoke(Sub()
+                                  Try
+                                      action(f)
+                                  Catch ex As Exception
+                                      Texts.Add(ex.ToString())
+                                      f.Close()
+                                  End Try
+                              End Sub)
             End If
         Next
+    End Sub
+
+    ''' <summary>A user's click: a check box changes and raises CheckStateChanged only when clicked.</summary>
+    Public Shared Sub Click(ByVal c As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
+    End Sub
+
+    ''' <summary>A user's double click on a grid cell: the cell becomes current, then the grid raises CellDoubleClick.</summary>
+    Public Shared Sub DoubleClick(ByVal grid As DataGridView, ByVal column As Integer, ByVal row As Integer)
+        grid.CurrentCell = grid.Rows(row).Cells(column)
+        GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {New DataGridViewCellEventArgs(column, row)})
     End Sub
 
     ''' <summary>Disposes the program's default form instances too: left to the finalizer, a form's disposal fails on

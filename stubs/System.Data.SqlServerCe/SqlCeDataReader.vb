@@ -48,6 +48,7 @@ Namespace System.Data.SqlServerCe
                     If t.Columns.Contains(c) Then r(c) = False
                 Next
                 If t.Columns.Contains("AllowDBNull") Then r("AllowDBNull") = True
+                r("ColumnName") = GetName(CInt(r("ColumnOrdinal")))
                 r("DataType") = DeclaredType(CInt(r("ColumnOrdinal")))
             Next
             Return t
@@ -107,10 +108,14 @@ Namespace System.Data.SqlServerCe
         Public Overrides Function GetDataTypeName(ByVal i As Integer) As String
             Return _inner.GetDataTypeName(i)
         End Function
+        ''' <summary>SQLite names a column that a nested join repeats "name:1"; SQL Server Compact gave the plain name.</summary>
         Public Overrides Function GetName(ByVal i As Integer) As String
-            Return _inner.GetName(i)
+            Return Text.RegularExpressions.Regex.Replace(_inner.GetName(i), ":\d+$", "")
         End Function
         Public Overrides Function GetOrdinal(ByVal name As String) As Integer
+            For i = 0 To FieldCount - 1
+                If String.Equals(GetName(i), name, StringComparison.OrdinalIgnoreCase) Then Return i
+            Next
             Return _inner.GetOrdinal(name)
         End Function
         Public Overrides Function IsDBNull(ByVal i As Integer) As Boolean
