@@ -312,6 +312,11 @@ Namespace Global.appCore
                     For Each n In {"K_DU", "K_MSZ", "K_AA", "K_SKZ", "K_BER", "K_UK"}
                         SetNode(kx.DocumentElement, n, If(Selected(vx.DocumentElement, n), "1", "0"))
                     Next
+                    ' The companion is priced again on its new services, with the tariff the item window prices with.
+                    If ReCalcDij(kx, midabex.My.Forms.frmNewKuldemeny.xmlDijtablazat, "K") Then
+                        kisero.sulydij = Val(NodeText(kx.DocumentElement, "alapdij"))
+                        kisero.dij_osszesen = Val(NodeText(kx.DocumentElement, "dij"))
+                    End If
                     kisero.szolgaltatasok = kx.OuterXml
                     DbManager_Kuldmenyek.SaveKuldmeny(kisero)
                 End If

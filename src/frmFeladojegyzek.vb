@@ -23,20 +23,12 @@ Friend Class frmFeladojegyzek
     Private Sub ReloadGrid(Optional ByVal selectId As Integer = 0)
         Dim query = CType(DbManager.DbContext.feladojegyzekek, Objects.ObjectQuery(Of feladojegyzekek))
         Dim lists = query.Execute(Objects.MergeOption.OverwriteChanges).OrderByDescending(Function(f) f.allapot).ThenByDescending(Function(f) f.datum_zaras).ThenByDescending(Function(f) f.datum_nyitas).ToList()
-        Dim t As New DataTable()
-        t.Columns.Add("id", GetType(Integer))
-        t.Columns.Add("jegyzeknev", GetType(String))
-        For Each c In {"datum_feladas", "datum_nyitas", "datum_zaras"}
-            t.Columns.Add(c, GetType(Date))
-        Next
-        t.Columns.Add("allapot_text", GetType(String))
-        t.Columns.Add("e_jegyzek_text", GetType(String))
+        ' Rows are added unbound, so that an empty date is an empty cell (Nothing), not DBNull.
+        dgvFeladojegyzekek.Rows.Clear()
         For Each f In lists
-            t.Rows.Add(f.id, f.jegyzeknev, f.datum_feladas, f.datum_nyitas, f.datum_zaras, If(f.allapot = "N", "Nyitott", "Lezárt"),
+            dgvFeladojegyzekek.Rows.Add(f.id, f.jegyzeknev, f.datum_feladas, f.datum_nyitas, f.datum_zaras, If(f.allapot = "N", "Nyitott", "Lezárt"),
                        If(f.e_jegyzek_allapot = "E", "E-mailben elküldve", If(f.e_jegyzek_allapot = "A", "Adathordozón", "Nem készült")))
         Next
-        dgvFeladojegyzekek.AutoGenerateColumns = False
-        dgvFeladojegyzekek.DataSource = t
         For Each r As DataGridViewRow In dgvFeladojegyzekek.Rows
             If CInt(r.Cells(0).Value) = selectId Then r.Cells(1).Selected = True
         Next

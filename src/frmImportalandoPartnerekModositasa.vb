@@ -126,7 +126,7 @@ Friend Class frmImportalandoPartnerekModositasa
 
         FolyamatJelzo.Minimum = 0
         FolyamatJelzo.Value = 0
-        FolyamatJelzo.Minimum = PartnerImportManager.ImportalandoPartnerek.Count
+        FolyamatJelzo.Maximum = PartnerImportManager.ImportalandoPartnerek.Count
         FolyamatJelzo.Visible = True
 
         If ExportalasTipusaCsv.Checked Then

@@ -470,6 +470,8 @@ Friend Class frmKuldemenyek
 
         Dim query = CType(DbManager.DbContext.kuldemenyek.Where(Function(k) k.feladojegyzekek.id = IDfj), Objects.ObjectQuery(Of kuldemenyek))
         Dim items = query.Execute(If(bFromDb, Objects.MergeOption.OverwriteChanges, Objects.MergeOption.AppendOnly)).OrderBy(Function(k) k.id).ToList()
+        ' Items deleted since the group selection leave it.
+        frmKuldemenyekMultiCheck.SelectedIDs.RemoveAll(Function(i) Not items.Any(Function(k) k.id = i))
 
         Dim t As New DataTable()
         For Each c In {"id", "sorszam", "eny_osszeg", "uv_osszeg"}

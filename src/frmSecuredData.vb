@@ -128,10 +128,6 @@ Friend Class frmSecuredData
     End Sub
 
     ''' <summary>
-    ''' Converts the gross fees in a tariff document to net fees in place, using each node's own AFA
-    ''' percentage.
-    ''' </summary>
-    ''' <summary>
     ''' Builds an HTML fee table for the selected record from the template files in the application
     ''' folder, writes it to dijtablazat.html and shows it in frmDijtablazat.
     ''' </summary>

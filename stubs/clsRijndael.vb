@@ -12,7 +12,7 @@ Public Class clsRijndael
     End Function
 
     Public Function EncryptData(ByVal bytMessage As Byte(), ByVal bytPassword As Byte()) As Byte()
-        Dim data((bytMessage.Length + 4 + 31) \ 32 * 32 - 1) As Byte
+        Dim data(((bytMessage.Length + 4 + 31) \ 32) * 32 - 1) As Byte
         BitConverter.GetBytes(bytMessage.Length).CopyTo(data, 0)
         bytMessage.CopyTo(data, 4)
         Using r = Cipher(bytPassword), t = r.CreateEncryptor()

@@ -43,4 +43,104 @@ Public Class FormTests
         End Using
         Assert.Equal({"Kiss Éva|CU4024AB0000101" & AppManager.GetCdvFromRagszam(101) & "6720001500|TV,UV|Nincs nyomtatva"}, rows.ToArray())
     End Sub
+
+    ''' <summary>Items to Kiss Éva as the items window makes them: a new one (400 g, occasional recipient), then "+ csomag" on
+    ''' it (weight given), then the first row modified without the occasional recipient. Returns each item's type and fee.</summary>
+    Private Shared Function NewPlusModify(ByVal megallapodas As String, ByVal suly As String) As String()
+        Dim fj = NewOpenList(megallapodas)
+        Dim n = 0
+        Using ui As New Ui
+            ui.On(Of frmCimiratnyomtatas)(Sub(f) f.btn_kilep.PerformClick())
+            ui.On(Of frmNewKuldemeny)(Sub(f)
+                                          n += 1
+                                          If n = 1 Then
+                                              f.editIrsz.Text = "6720"
+                                              f.editTelepules.Text = "Szeged"
+                                              f.editNev.Text = "Kiss Éva"
+                                              f.editCim.Text = "Fő u. 1."
+                                              f.editSuly.Text = "400"
+                                              f.cbK_AA.CheckState = CheckState.Checked
+                                          ElseIf n = 2 Then
+                                              f.editSuly.Text = suly
+                                          Else
+                                              f.cbK_AA.CheckState = CheckState.Unchecked
+                                          End If
+                                          f.btnOK.PerformClick()
+                                      End Sub)
+            ui.On(Of frmKuldemenyek)(Sub(f)
+                                         f.btnNew.PerformClick()
+                                         f.btnPlusCsomag.PerformClick()
+                                         f.dgvKuldemenyek.CurrentCell = f.dgvKuldemenyek.Rows(0).Cells(3)
+                                         f.btnModify.PerformClick()
+                                         f.Close()
+                                     End Sub)
+            Forms.frmKuldemenyek.MyShow(CObj(fj.id), Nothing)
+            Assert.Equal({"Biztosan módosítja a tételt?"}, ui.Texts.ToArray())
+        End Using
+        Return DbManager.DbContext.kuldemenyek.OrderBy(Function(k) k.id).ToList().Select(Function(k) k.tipus & " " & k.dij_osszesen).ToArray()
+    End Function
+
+    <Fact>
+    Sub PlusParcelInModeDPricesBothItemsAsOneShipment()
+        ' Net fees: 354 for each of a shipment's items (450 gross); the modification drops the occasional recipient's 79.
+        Assert.Equal({"D 354", "D 354"}, NewPlusModify("M2", "300"))
+    End Sub
+
+    <Fact>
+    Sub CompanionParcelIsPricedAgainWhenItsLeaderChanges()
+        ' Mode C: the companion's fee falls from 173 (157 + 10 % for the occasional recipient) with its leader's service.
+        Assert.Equal({"V 709", "K 157"}, NewPlusModify("M1", "1200"))
+    End Sub
+
+    ''' <summary>Three items to three recipients of an open list in mode D.</summary>
+    Private Shared Function ThreeItems() As feladojegyzekek
+        Dim fj = NewOpenList()
+        For Each nev In {"Kiss Éva", "Nagy Ádám", "Szabó Béla"}
+            Dim k = NewItem(fj)
+            k.cimzett_nev = nev
+            DbManager_Kuldmenyek.SaveKuldmeny(k)
+        Next
+        Return fj
+    End Function
+
+    <Fact>
+    Sub GroupSelectionFromARowColoursAndSelectsOnlyThoseRows()
+        Dim fj = ThreeItems()
+        Dim rows As String() = Nothing
+        Using ui As New Ui
+            ui.On(Of frmKuldemenyekMultiCheck)(Sub(f) f.btnOK.PerformClick())
+            ui.On(Of frmKuldemenyek)(Sub(f)
+                                         f.dgvKuldemenyek.CurrentCell = f.dgvKuldemenyek.Rows(1).Cells(3)
+                                         f.btnMultiCheck.PerformClick()
+                                         rows = f.dgvKuldemenyek.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("Nev").Value) & "|" & r.Selected & "|" & r.DefaultCellStyle.BackColor.Name).ToArray()
+                                         f.Close()
+                                     End Sub)
+            Forms.frmKuldemenyek.MyShow(CObj(fj.id), Nothing)
+            Assert.Equal({"Kijelölt tételek száma: 2"}, ui.Texts.ToArray())
+        End Using
+        Assert.Equal({"Kiss Éva|False|White", "Nagy Ádám|True|GreenYellow", "Szabó Béla|True|GreenYellow"}, rows)
+    End Sub
+
+    <Fact>
+    Sub ItemsLeftAfterDeletingAGroupSelectionCanBeModified()
+        Dim fj = ThreeItems()
+        Dim shown As String = Nothing
+        Using ui As New Ui
+            ui.On(Of frmKuldemenyekMultiCheck)(Sub(f) f.btnOK.PerformClick())
+            ui.On(Of frmNewKuldemeny)(Sub(f)
+                                          shown = f.editNev.Text
+                                          f.Close()
+                                      End Sub)
+            ui.On(Of frmKuldemenyek)(Sub(f)
+                                         f.dgvKuldemenyek.CurrentCell = f.dgvKuldemenyek.Rows(1).Cells(3)
+                                         f.btnMultiCheck.PerformClick()
+                                         f.btnDelete.PerformClick()
+                                         f.btnModify.PerformClick()
+                                         f.Close()
+                                     End Sub)
+            Forms.frmKuldemenyek.MyShow(CObj(fj.id), Nothing)
+            Assert.Equal({"Kijelölt tételek száma: 2", "Biztosan törli a küldeményt/küldeményeket?", "2 küldemény törölve!"}, ui.Texts.ToArray())
+        End Using
+        Assert.Equal("Kiss Éva", shown)
+    End Sub
 End Class

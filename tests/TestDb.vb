@@ -80,6 +80,10 @@ Module TestDb
         Dim dir = My.Application.Info.DirectoryPath
         File.Copy(Path.Combine(dir, "DbSource.dat"), Path.Combine(dir, "adatbazisok", name), True)
         DbManager.BuildEntityConnection(name)
+        ' The label offsets that AppManager.UpdateSystem seeds at start-up.
+        For Each kulcs In {"cimirat_x", "cimirat_y", "cimirat_eltol"}
+            AppManager.SetConfigData(kulcs, "0", False)
+        Next
         Return name
     End Function
 End Module
