@@ -125,4 +125,27 @@ Public Class FeladojegyzekTests
         End Using
         Assert.Equal({"frmFeladojegyzek", "frmPartnerek", "frmSecuredData", "frmSettings", "frmBackup", "frmPassword"}, opened.ToArray())
     End Sub
+
+    <Fact>
+    Sub ListGridIsExportedToXmlWithAnOpenList()
+        NewOpenList()
+        Dim file = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".xml")
+        Using ui As New Ui
+            ui.On(Of frmExportGrid)(Sub(f)
+                                        f.rbFileType_XML.Checked = True
+                                        f.editFileName.Text = file
+                                        f.btnStart.PerformClick()
+                                        f.Close()
+                                    End Sub)
+            ui.On(Of frmFeladojegyzek)(Sub(f)
+                                           f.btnExport.PerformClick()
+                                           f.Close()
+                                       End Sub)
+            Forms.frmFeladojegyzek.InitFrom()
+            Forms.frmFeladojegyzek.ShowDialog()
+            Assert.Equal({"Exportálás kész!"}, ui.Texts.ToArray())
+        End Using
+        Dim sor = XDocument.Load(file).Root.Element("sor")
+        Assert.Equal({"Teszt", "", "Nyitott"}, {sor.Element("adat_2").Value, sor.Element("adat_5").Value, sor.Element("adat_6").Value})
+    End Sub
 End Class

@@ -141,4 +141,22 @@ Public Class PartnerTests
         End Using
         Assert.Equal({"Kiss Éva|6720|Szeged"}, Names())
     End Sub
+
+    <Fact>
+    Sub ImportCorrectionWindowExportsItsRows()
+        NewCompanyDb()
+        Dim file = Path.GetTempFileName() & ".csv"
+        IO.File.WriteAllLines(file, {"1;Kiss Éva;Szeged;Kárász u. 1.;9999;;;;;P1", "2;Nagy Ádám;Szeged;Fő u. 2.;6720;;;;;P2"})
+        Dim export = Path.GetTempFileName() & ".csv"
+        Using ui As New Ui
+            ui.Files.Enqueue(export)
+            ui.On(Of frmImportalandoPartnerekModositasa)(Sub(f)
+                                                              f.Export.PerformClick()
+                                                              f.Close()
+                                                          End Sub)
+            ImportExport(ui, True, file)
+            Assert.Equal({"Az exportálás sikerült!"}, ui.Texts.ToArray())
+        End Using
+        Assert.Equal(2, IO.File.ReadAllLines(export).Where(Function(l) l.Contains("Szeged")).Count())
+    End Sub
 End Class
