@@ -81,7 +81,11 @@ Public Class frmEmailTemplateEditor
                     IO.File.Delete(fileLocation)
                 End If
 
-                myThumbnail.Save(fileLocation, Imaging.ImageFormat.Jpeg)
+                ' Saved through a managed stream: GDI+ takes a path as it is, backslashes and all.
+                IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\User_Images")
+                Using logo = IO.File.Create(fileLocation)
+                    myThumbnail.Save(logo, Imaging.ImageFormat.Jpeg)
+                End Using
                 ' The logo path is written to configuration at once, so it stays in effect even if
                 ' the form is closed with Cancel.
                 SetConfigData("logo_url", fileLocation, False)

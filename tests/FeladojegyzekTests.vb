@@ -148,4 +148,21 @@ Public Class FeladojegyzekTests
         Dim sor = XDocument.Load(file).Root.Element("sor")
         Assert.Equal({"Teszt", "", "Nyitott"}, {sor.Element("adat_2").Value, sor.Element("adat_5").Value, sor.Element("adat_6").Value})
     End Sub
+
+    <Fact>
+    Sub PrintedListHoldsTheItemsAndTheirTotal()
+        Dim fj = NewOpenList()
+        Dim ids = {NewItem(fj).id, NewItem(fj, 0).id}
+        Try
+            Forms.frmJegyzeknyomtat.MyShow(fj.id, Nothing)
+        Catch ex As ComponentModel.Win32Exception
+            ' Mono cannot hand the page to the desktop's browser; that is not part of the test.
+        End Try
+        Dim html = File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "feladojegyzek.html"))
+        For Each id In ids
+            Assert.Contains(AppManager.ragszam_full(fj.id, id), html)
+        Next
+        Assert.Contains("Meg&aacute;llapod&aacute;s: M2", html)
+        Assert.Contains("<b>1800</b>", html)
+    End Sub
 End Class

@@ -7,10 +7,6 @@ Public Class SlipTests
     <Fact>
     Sub FeeTableShowsATieredPercentFeeAsPercent()
         NewOpenList()
-        Dim dir = My.Application.Info.DirectoryPath
-        File.WriteAllText(Path.Combine(dir, "dijtablazat_sablon.html"), "<:megallapodasok:>")
-        File.WriteAllText(Path.Combine(dir, "dijtablazat_sablon_md.html"), "<:tobbletszolg:>")
-        File.WriteAllText(Path.Combine(dir, "dijtablazat_sablon_mc.html"), "<:tobbletszolg_vezer:>")
         Using ui As New Ui
             ui.On(Of frmDijtablazat)(Sub(f) f.Close())
             ui.On(Of frmSecuredData)(Sub(f)
@@ -19,7 +15,7 @@ Public Class SlipTests
                                      End Sub)
             Forms.frmSecuredData.ShowDialog()
         End Using
-        Dim html = File.ReadAllText(Path.Combine(dir, "dijtablazat.html"))
+        Dim html = File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "dijtablazat.html"))
         Assert.Contains("minimum: 1 %", html)
         Assert.Contains("Alapdíj: 10000 Ft-ig 200 Ft", html)
     End Sub

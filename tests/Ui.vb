@@ -37,7 +37,7 @@ Public Class Ui
                 f.DialogResult = DialogResult.Yes
             ElseIf name = "DialogForm" AndAlso Files.Count > 0 Then
                 _handled.Add(f)
-                f.Controls.OfType(Of ComboBox)().First(Function(c) c.Text = "").Text = Files.Dequeue()
+                f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Files.Dequeue()
                 f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
             ElseIf _actions.ContainsKey(name) Then
                 _handled.Add(f)
