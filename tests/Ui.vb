@@ -27,20 +27,25 @@ Public Class Ui
         _actions(GetType(T).Name) = Sub(f) action(CType(f, T))
     End Sub
 
+    ''' <summary>A window is handled once each time it shows: a dialog shown again at once is never seen hidden in between.</summary>
+    Private Sub Handled(ByVal f As Form)
+        _handled.Add(f)
+        AddHandler f.VisibleChanged, Sub() If Not f.Visible Then _handled.Remove(f)
+    End Sub
+
     Private Sub Timer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer.Tick
-        _handled.RemoveWhere(Function(f) f.IsDisposed OrElse Not f.Visible)
         For Each f In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Visible AndAlso Not _handled.Contains(x)).ToList()
             Dim name = f.GetType().Name
             If name = "MessageBoxForm" Then
-                _handled.Add(f)
+                Handled(f)
                 Texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
                 f.DialogResult = DialogResult.Yes
             ElseIf name = "DialogForm" AndAlso Files.Count > 0 Then
-                _handled.Add(f)
+                Handled(f)
                 f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Files.Dequeue()
                 f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
             ElseIf _actions.ContainsKey(name) Then
-                _handled.Add(f)
+                Handled(f)
                 ' Run from the message queue, not inside Tick: a window the action opens must not stop this timer. A window
                 ' whose action fails is closed, so that the test goes on to its asserts.
                 Dim action = _actions(name)
