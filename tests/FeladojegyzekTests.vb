@@ -165,4 +165,60 @@ Public Class FeladojegyzekTests
         Assert.Contains("Meg&aacute;llapod&aacute;s: M2", html)
         Assert.Contains("<b>1800</b>", html)
     End Sub
+
+    <Fact>
+    Sub ListHeaderIsModifiedInItsWindow()
+        NewOpenList()
+        Dim rows As List(Of String) = Nothing
+        Using ui As New Ui
+            ui.On(Of frmNewJegyzek)(Sub(n)
+                                        n.txtFeladojegyzekNev.Text = "Teszt 1b"
+                                        n.btnOK.PerformClick()
+                                    End Sub)
+            ui.On(Of frmFeladojegyzek)(Sub(f)
+                                           f.btnModify.PerformClick()
+                                           rows = ListRows(f)
+                                           f.Close()
+                                       End Sub)
+            Forms.frmFeladojegyzek.InitFrom()
+            Forms.frmFeladojegyzek.ShowDialog()
+        End Using
+        Assert.Equal({"Teszt 1b|Nyitott"}, rows.ToArray())
+    End Sub
+
+    <Fact>
+    Sub ElectronicListWindowMailsTheRecipientsAndWritesTheListToTheFolder()
+        Dim fj = NewOpenList()
+        Dim k = NewItem(fj)
+        k.cimzett_email = "eva@example.hu"
+        DbManager_Kuldmenyek.SaveKuldmeny(k)
+        Dim dir = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        AppManager.SetConfigData("mentesi_utvonal", dir, True)
+        AppManager.SetConfigData("e-feladojegyzek.tovabbitasimod", "0", True)
+        AppManager.SetConfigData("EFJ_PRINT_BIZONYLAT", "NO", True)
+        AppManager.SetConfigData("IS_SEND_EMAIL_FJCLOSE", "NO", True)
+        AppManager.SetConfigData("IS_MAKE_EJEGYZEK_SILENT", "NO", True)
+        AppManager.SetConfigData("SEND_EMAIL_SENDER", "felado@example.hu", False)
+        AppManager.SetConfigData("SMTP_SERVER", "localhost", True)
+        AppManager.SetConfigData("SMTP_AUTH", "NO", True)
+        AppManager.SetConfigData("SMTP_SSL", "NO", True)
+        Using sink As New SmtpSink, ui As New Ui
+            ui.On(Of frmEfeladojegyzek)(Sub(f)
+                                            f.btnSendMail.PerformClick()
+                                            f.btn_keszit.PerformClick()
+                                        End Sub)
+            ui.On(Of frmFeladojegyzek)(Sub(f)
+                                           f.btnLezaras.PerformClick()
+                                           f.btnEFeladojegyzek.PerformClick()
+                                           f.Close()
+                                       End Sub)
+            Forms.frmFeladojegyzek.InitFrom()
+            Forms.frmFeladojegyzek.ShowDialog()
+            Assert.Equal({"Elküldött értesítők: 1 db, sikertelen: 0 db.", "Az elektronikus feladójegyzék elkészült!"}, ui.Texts.ToArray())
+            Assert.Equal({"eva@example.hu"}, sink.Recipients.ToArray())
+        End Using
+        Assert.Contains(AppManager.ragszam_full(fj.id, k.id), File.ReadAllText(Directory.GetFiles(dir, "adat.xml", SearchOption.AllDirectories).Single()))
+        Assert.Equal("A", DbManager_FeladoJegyzek.GetFeladoJegyzekById(fj.id).e_jegyzek_allapot)
+    End Sub
 End Class

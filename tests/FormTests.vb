@@ -143,4 +143,41 @@ Public Class FormTests
         End Using
         Assert.Equal("Kiss Éva", shown)
     End Sub
+
+    <Fact>
+    Sub ItemsAreExportedInEachFormatAndTheCsvImportsAgain()
+        Dim fj = ThreeItems()
+        Dim dir = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(dir)
+        Dim files = {"CSV", "XML", "XLS"}.Select(Function(e) Path.Combine(dir, "kuldemenyek." & e)).ToArray()
+        Dim n = 0
+        Using ui As New Ui
+            ui.On(Of frmExportKuldemenyek)(Sub(f)
+                                               Dim file = files(n Mod 3)
+                                               f.rbImport.Checked = n = 3
+                                               CType(f.Controls.Find(If(n = 2, "rbFileTypeXLS", "rbFileType_" & Path.GetExtension(file).Substring(1)), True)(0), RadioButton).Checked = True
+                                               f.editFileName.Text = file
+                                               n += 1
+                                               f.btnStart.PerformClick()
+                                               If f.Visible Then f.Close()
+                                           End Sub)
+            ui.On(Of frmKuldemenyek)(Sub(f)
+                                         For i = 1 To 3
+                                             f.btnExport.PerformClick()
+                                         Next
+                                         For Each k In DbManager.DbContext.kuldemenyek.ToList()
+                                             DbManager_Kuldmenyek.DeleteKiseroCsomagByIds(CStr(k.id))
+                                         Next
+                                         f.btnExport.PerformClick()
+                                         f.Close()
+                                     End Sub)
+            Forms.frmKuldemenyek.MyShow(CObj(fj.id), Nothing)
+            Assert.Equal({"Exportálás kész!", "Exportálás kész!", "Exportálás kész!", "A küldemények importálása megtörtént!"}, ui.Texts.ToArray())
+        End Using
+        Assert.Equal(3, XDocument.Load(files(1)).Root.Elements("sor").Count())
+        Dim xls As clsOleXlsManager = Nothing
+        AppManager.InitExcel(xls, files(2))
+        Assert.Equal("Szabó Béla", xls.GetTable().Rows(2)(1))
+        Assert.Equal({"Kiss Éva", "Nagy Ádám", "Szabó Béla"}, DbManager.DbContext.kuldemenyek.OrderBy(Function(k) k.id).Select(Function(k) k.cimzett_nev).ToArray())
+    End Sub
 End Class
