@@ -94,9 +94,6 @@ Public Class AppManagerTests
     <Fact>
     Sub SendMailDeliversToTheSmtpServerOfTheSettings()
         Using sink As New SmtpSink
-            AppManager.SetConfigData("SMTP_SERVER", "localhost", True)
-            AppManager.SetConfigData("SMTP_AUTH", "NO", True)
-            AppManager.SetConfigData("SMTP_SSL", "NO", True)
             Dim att = Path.GetTempFileName()
             File.WriteAllText(att, "<adat/>")
             Assert.Equal("", AppManager.SendMail("felado@example.hu", "cimzett@example.hu", "masolat@example.hu", Nothing, "Feladójegyzék", "Csatolva", False, New Dictionary(Of String, String) From {{att, ""}}, ""))

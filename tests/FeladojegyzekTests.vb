@@ -28,23 +28,26 @@ Public Class FeladojegyzekTests
     End Sub
 
     <Fact>
-    Sub NewListAppearsOpenInTheGrid()
+    Sub NewListAppearsOpenInTheGridAndItsHeaderIsModified()
         NewOpenList()
-        Dim rows As List(Of String) = Nothing
+        Dim names As New Queue(Of String)({"Teszt 1", "Teszt 1b"})
+        Dim rows As New List(Of String)
         Using ui As New Ui
             ui.On(Of frmNewJegyzek)(Sub(n)
-                                        n.txtFeladojegyzekNev.Text = "Teszt 1"
+                                        n.txtFeladojegyzekNev.Text = names.Dequeue()
                                         n.btnOK.PerformClick()
                                     End Sub)
             ui.On(Of frmFeladojegyzek)(Sub(f)
                                            f.btnNew.PerformClick()
-                                           rows = ListRows(f)
+                                           rows.AddRange(ListRows(f).OrderBy(Function(r) r, StringComparer.Ordinal))
+                                           f.btnModify.PerformClick()
+                                           rows.AddRange(ListRows(f).OrderBy(Function(r) r, StringComparer.Ordinal))
                                            f.Close()
                                        End Sub)
             Forms.frmFeladojegyzek.InitFrom()
             Forms.frmFeladojegyzek.ShowDialog()
         End Using
-        Assert.Equal({"Teszt 1|Nyitott", "Teszt|Nyitott"}, rows.OrderBy(Function(r) r, StringComparer.Ordinal).ToArray())
+        Assert.Equal({"Teszt 1|Nyitott", "Teszt|Nyitott", "Teszt 1b|Nyitott", "Teszt|Nyitott"}, rows.ToArray())
     End Sub
 
     <Fact>
@@ -167,31 +170,9 @@ Public Class FeladojegyzekTests
     End Sub
 
     <Fact>
-    Sub ListHeaderIsModifiedInItsWindow()
-        NewOpenList()
-        Dim rows As List(Of String) = Nothing
-        Using ui As New Ui
-            ui.On(Of frmNewJegyzek)(Sub(n)
-                                        n.txtFeladojegyzekNev.Text = "Teszt 1b"
-                                        n.btnOK.PerformClick()
-                                    End Sub)
-            ui.On(Of frmFeladojegyzek)(Sub(f)
-                                           f.btnModify.PerformClick()
-                                           rows = ListRows(f)
-                                           f.Close()
-                                       End Sub)
-            Forms.frmFeladojegyzek.InitFrom()
-            Forms.frmFeladojegyzek.ShowDialog()
-        End Using
-        Assert.Equal({"Teszt 1b|Nyitott"}, rows.ToArray())
-    End Sub
-
-    <Fact>
     Sub ElectronicListWindowMailsTheRecipientsAndWritesTheListToTheFolder()
         Dim fj = NewOpenList()
-        Dim k = NewItem(fj)
-        k.cimzett_email = "eva@example.hu"
-        DbManager_Kuldmenyek.SaveKuldmeny(k)
+        Dim k = NewItem(fj, email:="eva@example.hu")
         Dim dir = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(dir)
         AppManager.SetConfigData("mentesi_utvonal", dir, True)
@@ -200,9 +181,6 @@ Public Class FeladojegyzekTests
         AppManager.SetConfigData("IS_SEND_EMAIL_FJCLOSE", "NO", True)
         AppManager.SetConfigData("IS_MAKE_EJEGYZEK_SILENT", "NO", True)
         AppManager.SetConfigData("SEND_EMAIL_SENDER", "felado@example.hu", False)
-        AppManager.SetConfigData("SMTP_SERVER", "localhost", True)
-        AppManager.SetConfigData("SMTP_AUTH", "NO", True)
-        AppManager.SetConfigData("SMTP_SSL", "NO", True)
         Using sink As New SmtpSink, ui As New Ui
             ui.On(Of frmEfeladojegyzek)(Sub(f)
                                             f.btnSendMail.PerformClick()

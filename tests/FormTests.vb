@@ -3,18 +3,23 @@ Imports appCore
 
 Public Class FormTests
 
+    ''' <summary>A new item typed into the item window: Kiss Éva in Szeged, 400 g, with an occasional recipient.</summary>
+    Private Shared Sub NewItemToKissEva(ByVal f As frmNewKuldemeny)
+        f.editIrsz.Text = "6720"
+        f.editTelepules.Text = "Szeged"
+        f.editNev.Text = "Kiss Éva"
+        f.editCim.Text = "Fő u. 1."
+        f.editSuly.Text = "400"
+        f.cbK_AA.CheckState = CheckState.Checked
+    End Sub
+
     <Fact>
     Sub NewItemWindowShowsTheFeeOfAWeightAndAServiceAndZeroBeyondTheBands()
         Dim fj = NewOpenList()
         Dim shown As New List(Of String)
         Using ui As New Ui
             ui.On(Of frmNewKuldemeny)(Sub(f)
-                                          f.editIrsz.Text = "6720"
-                                          f.editTelepules.Text = "Szeged"
-                                          f.editNev.Text = "Kiss Éva"
-                                          f.editCim.Text = "Fő u. 1."
-                                          f.editSuly.Text = "400"
-                                          f.cbK_AA.CheckState = CheckState.Checked
+                                          NewItemToKissEva(f)
                                           shown.AddRange({f.labelAlapdij.Text, f.labelSzolgdij.Text, f.labelOsszesen.Text})
                                           f.editSuly.Text = "3000"
                                           shown.Add(f.labelOsszesen.Text)
@@ -54,12 +59,7 @@ Public Class FormTests
             ui.On(Of frmNewKuldemeny)(Sub(f)
                                           n += 1
                                           If n = 1 Then
-                                              f.editIrsz.Text = "6720"
-                                              f.editTelepules.Text = "Szeged"
-                                              f.editNev.Text = "Kiss Éva"
-                                              f.editCim.Text = "Fő u. 1."
-                                              f.editSuly.Text = "400"
-                                              f.cbK_AA.CheckState = CheckState.Checked
+                                              NewItemToKissEva(f)
                                           ElseIf n = 2 Then
                                               f.editSuly.Text = suly
                                           Else
@@ -179,5 +179,23 @@ Public Class FormTests
         AppManager.InitExcel(xls, files(2))
         Assert.Equal("Szabó Béla", xls.GetTable().Rows(2)(1))
         Assert.Equal({"Kiss Éva", "Nagy Ádám", "Szabó Béla"}, DbManager.DbContext.kuldemenyek.OrderBy(Function(k) k.id).Select(Function(k) k.cimzett_nev).ToArray())
+    End Sub
+
+    <Fact>
+    Sub ItemSearchTypedLetterByLetterStaysInTheChosenColumn()
+        Dim fj = ThreeItems()
+        Dim counts As New List(Of Integer)
+        Using ui As New Ui
+            ui.On(Of frmKuldemenyek)(Sub(f)
+                                         f.dgvKuldemenyek.CurrentCell = f.dgvKuldemenyek.Rows(0).Cells("Nev")
+                                         For Each c In "Na"
+                                             f.editFind.Text &= c
+                                             counts.Add(f.dgvKuldemenyek.Rows.Count)
+                                         Next
+                                         f.Close()
+                                     End Sub)
+            Forms.frmKuldemenyek.MyShow(CObj(fj.id), Nothing)
+        End Using
+        Assert.Equal({1, 1}, counts.ToArray())
     End Sub
 End Class

@@ -7,16 +7,11 @@ Public Class SettingsTests
     <Fact>
     Sub RecipientsAreMailedTheTemplateWithItsLogoWhenTheListIsClosed()
         Dim fj = NewOpenList()
-        Dim k = NewItem(fj)
-        k.cimzett_email = "eva@example.hu"
-        DbManager_Kuldmenyek.SaveKuldmeny(k)
+        NewItem(fj, email:="eva@example.hu")
         Dim kep = Path.GetTempFileName() & ".jpg"
         Using b As New Drawing.Bitmap(200, 100)
             b.Save(kep, Drawing.Imaging.ImageFormat.Jpeg)
         End Using
-        AppManager.SetConfigData("SMTP_SERVER", "localhost", True)
-        AppManager.SetConfigData("SMTP_AUTH", "NO", True)
-        AppManager.SetConfigData("SMTP_SSL", "NO", True)
         AppManager.SetConfigData("IS_SEND_EMAIL_FJCLOSE", "YES", True)
         Using sink As New SmtpSink, ui As New Ui
             ui.Files.Enqueue(kep)

@@ -1,7 +1,8 @@
+Imports appCore
 Imports System.Net
 Imports System.Net.Sockets
 
-''' <summary>An SMTP server on this machine that accepts every message and keeps its recipients and raw text.</summary>
+''' <summary>An SMTP server on this machine, which the settings point at, that accepts every message and keeps its recipients and raw text.</summary>
 Public Class SmtpSink
     Implements IDisposable
 
@@ -11,6 +12,10 @@ Public Class SmtpSink
 
     Public Sub New()
         _listener.Start()
+        ' The program's SMTP settings point at this machine.
+        AppManager.SetConfigData("SMTP_SERVER", "localhost", True)
+        AppManager.SetConfigData("SMTP_AUTH", "NO", True)
+        AppManager.SetConfigData("SMTP_SSL", "NO", True)
         Dim t As New Threading.Thread(AddressOf Serve) With {.IsBackground = True}
         t.Start()
     End Sub

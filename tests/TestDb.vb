@@ -60,9 +60,9 @@ Module TestDb
     End Property
 
     ''' <summary>An item with cash on delivery and a return receipt, saved and then linked to the list as frmNewKuldemeny does.</summary>
-    Function NewItem(ByVal fj As feladojegyzekek, Optional ByVal uv As Integer = 1500) As kuldemenyek
+    Function NewItem(ByVal fj As feladojegyzekek, Optional ByVal uv As Integer = 1500, Optional ByVal email As String = Nothing) As kuldemenyek
         Dim id As Integer
-        Dim k = DbManager_Kuldmenyek.SaveKuldmeny(New kuldemenyek With {.cimzett_nev = "Kiss Éva", .cimzett_irsz = "6720", .cimzett_telepules_1 = "Szeged", .cimzett_cim = "Fő u. 1.",
+        Dim k = DbManager_Kuldmenyek.SaveKuldmeny(New kuldemenyek With {.cimzett_nev = "Kiss Éva", .cimzett_email = email, .cimzett_irsz = "6720", .cimzett_telepules_1 = "Szeged", .cimzett_cim = "Fő u. 1.",
             .suly = 400, .sulydij = 500, .dij_osszesen = 900, .uv_osszeg = uv, .eny_osszeg = 0, .id_vezer = 0, .ragszam = AppManager.RagszamGetNext(If(uv > 0, "CU", "CE"), id), .cimirat_nyomtatva = "N", .tipus = "D",
             .szolgaltatasok = String.Format("<szolgaltatasok><suly>400</suly><K_AA>0</K_AA><K_SKZ>0</K_SKZ><K_TEV>1</K_TEV><K_TOR>0</K_TOR><K_DU>0</K_DU><K_MSZ>0</K_MSZ><K_TER>0</K_TER><K_BER>0</K_BER><K_UK>0</K_UK>" &
                 "<K_ENY_OSSZEG>0</K_ENY_OSSZEG><K_ENY_DIJ>0</K_ENY_DIJ><K_UV_OSSZEG>{0}</K_UV_OSSZEG><K_UV_DIJ>400</K_UV_DIJ><K_EFC_DIJ>0</K_EFC_DIJ><K_EFC_TIPUS></K_EFC_TIPUS><K_EFC_ADAT></K_EFC_ADAT>" &
