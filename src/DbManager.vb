@@ -60,6 +60,7 @@ Public Class DbManager
         ' Non-numeric entries are dropped before the IDs are pasted into the IN list, so only
         ' digits (with optional sign or whitespace) reach the SQL text.
         Dim safeIds As String = String.Join(",", KuldemenyIDs.Split(","c).Where(Function(s) Long.TryParse(s, parsedId)))
+        If safeIds = String.Empty Then safeIds = "NULL"
         Dim command As String = "SELECT k.* FROM kuldemenyek k LEFT JOIN ragszamok r ON r.id = k.id_ragszam WHERE k.id in (" & safeIds & ") ORDER BY k.id, k.cimzett_nev, k.cimzett_irsz, k.cimzett_telepules, k.cimzett_cim, k.tipus DESC, k.id_vezer, r.tipus, k.ragszam"
         Dim table As DataTable = New DataTable()
         table = ExecuteStringQuery(command)
@@ -67,7 +68,7 @@ Public Class DbManager
         Dim nr As DataRow
         ' Reorders the result to follow the caller's ID order. For ids "7,3,9", the rows end up 7,
         ' 3, 9 whatever order the query returned them in. IDs with no row are skipped.
-        Dim ids = KuldemenyIDs.Split(",")
+        Dim ids = KuldemenyIDs.Split(","c).Where(Function(s) Long.TryParse(s, parsedId)).ToArray()
         For i As Integer = 0 To ids.Length - 1
             ' Column 0 of k.* is compared with the ID text, so the id column must stay first in
             ' kuldemenyek.
@@ -114,6 +115,7 @@ Public Class DbManager
             ' embedded resources.
             ec.Metadata = String.Format("{0}\Midabex_Model.csdl|{0}\Midabex_Model.ssdl|{0}\Midabex_Model.msl", My.Application.Info.DirectoryPath)
             DbContext = New midabexEntities(ec.ToString())
+            Return True
 
         Catch ex As Exception
             Throw (ex)
@@ -171,21 +173,22 @@ Public Class DbManager
     Public Shared Function CheckTableExists(ByVal fileName As String, ByVal tableName As String) As Boolean
         Dim bExists As Boolean = False
         ' intialize the data connection
-        Dim iConn As SqlCeConnection = GetConncetion(fileName)
-        ' creates the query to check
-        Dim cmdQueryTables As New SqlCeCommand(("SELECT * FROM INFORMATION_SCHEMA.TABLES"), iConn)
-        Dim param(3) As String
-        param(2) = tableName
-        iConn.Open()
-        ' executes the query
-        Using rdrResults As Common.DbDataReader = cmdQueryTables.ExecuteReader
-            Do While rdrResults.Read
-                ' checks if there is any row with the specified name
-                If tableName.Equals(rdrResults(2).ToString, StringComparison.OrdinalIgnoreCase) Then
-                    bExists = True
-                    Exit Do
-                End If
-            Loop
+        Using iConn As SqlCeConnection = GetConncetion(fileName)
+            ' creates the query to check
+            Dim cmdQueryTables As New SqlCeCommand(("SELECT * FROM INFORMATION_SCHEMA.TABLES"), iConn)
+            Dim param(3) As String
+            param(2) = tableName
+            iConn.Open()
+            ' executes the query
+            Using rdrResults As Common.DbDataReader = cmdQueryTables.ExecuteReader
+                Do While rdrResults.Read
+                    ' checks if there is any row with the specified name
+                    If tableName.Equals(rdrResults(2).ToString, StringComparison.OrdinalIgnoreCase) Then
+                        bExists = True
+                        Exit Do
+                    End If
+                Loop
+            End Using
         End Using
         Return bExists
     End Function
@@ -209,6 +212,8 @@ Public Class DbManager
             conn.Close()
         Catch ex As Exception
             Throw (ex)  ' caused by errors in sql statement
+        Finally
+            conn.Close()
         End Try
 
         Return returnDt
@@ -220,10 +225,13 @@ Public Class DbManager
         command = New SqlCeCommand(myExecuteQuery, conn)
         'open sql server compact
         command.Connection.Open()
-        'command executed here
-        command.ExecuteNonQuery()
-        'close sql server compact connection
-        command.Connection.Close()
+        Try
+            'command executed here
+            command.ExecuteNonQuery()
+        Finally
+            'close sql server compact connection
+            command.Connection.Close()
+        End Try
     End Sub
     Public Shared Function GetSzolgByTelepulesAndIrSzam(ByVal irsz As String, ByVal telepules As String) As List(Of irszam)
 
