@@ -75,6 +75,8 @@ Public Class DbManager_Partnerek
             ' Email and phone are compared with String.Equals, which is exact and case-sensitive.
             ' A Nothing argument never matches.
             For Each partner In partnerek_Common
+                partnerPhone = String.Empty
+                partnerEmail = String.Empty
 
                 'Telefonszám beállítása
                 If Not String.IsNullOrEmpty(partner.telefon) Then
