@@ -119,7 +119,6 @@ Friend Class clsKuldemenyImportManager
 
         Dim ExportDoc As XmlDocument
         Dim ExportDocElement As XmlElement
-        Dim XMLSzolgalatasok As XmlDocument
 
         ExportDoc = New XmlDocument()
 
@@ -134,8 +133,6 @@ Friend Class clsKuldemenyImportManager
         For Each Kuldemeny In ImportalandoKuldemenyek
             Application.DoEvents()
             RowIndex = RowIndex + 1
-            XMLSzolgalatasok = New XmlDocument()
-            XMLSzolgalatasok.LoadXml(Kuldemeny.Kulonszolgaltatasok)
 
             Dim ExportRow As XmlElement = ExportDoc.CreateElement("sor")
             root.AppendChild(ExportRow)
@@ -233,8 +230,7 @@ L0:     MsgBox("Az exportálás nem sikerült!", vbCritical)
 
 
     ''' <summary>
-    ''' The file is opened for appending, so rows go after any existing content and no header is
-    ''' written.
+    ''' An existing file is replaced, and no header is written.
     ''' </summary>
     Public Sub ExportCSV(ByVal Filename As String)
         On Error GoTo L0
@@ -245,7 +241,7 @@ L0:     MsgBox("Az exportálás nem sikerült!", vbCritical)
 
         Dim Kuldemeny As clsKuldemeny
 
-        sw = New StreamWriter(Filename, True, System.Text.Encoding.Default)
+        sw = New StreamWriter(Filename, False, System.Text.Encoding.Default)
 
         RowIndex = 0
         For Each Kuldemeny In ImportalandoKuldemenyek
@@ -285,7 +281,8 @@ L0:     MsgBox("Az exportálás nem sikerült!", vbCritical)
         sw.Close()
         MsgBox("Az exportálás sikerült!", vbInformation)
         Exit Sub
-L0:     MsgBox("Az exportálás nem sikerült!", vbCritical)
+L0:     If Not sw Is Nothing Then sw.Close()
+        MsgBox("Az exportálás nem sikerült!", vbCritical)
 
     End Sub
 
@@ -738,6 +735,7 @@ L0:     MsgBox("Az exportálás nem sikerült!", vbCritical)
                 ImportalandoKuldemenyek.Add(Kuldemeny)
             Next
         Catch ex As Exception
+            Return False
         End Try
         XMLDocument = Nothing
         LoadXML = True
@@ -850,7 +848,7 @@ L0:     MsgBox("Az exportálás nem sikerült!", vbCritical)
             LoadCSV = True
             Exit Function
         Catch ex As Exception
-            FileClose(1)
+            FileClose(lInputFile)
         End Try
 
     End Function
