@@ -129,9 +129,9 @@ ErrorRutin:
 
         On Error GoTo ErrorRutin
 
-        ' The True argument appends to an existing file instead of replacing it. Encoding.Default
+        ' The False argument replaces an existing file instead of appending to it. Encoding.Default
         ' is the system ANSI code page.
-        iSR = New System.IO.StreamWriter(Filename, True, System.Text.Encoding.Default)
+        iSR = New System.IO.StreamWriter(Filename, False, System.Text.Encoding.Default)
 
         EllenorzottRekordok = 0
         For Each Partner In ImportalandoPartnerek
@@ -165,6 +165,7 @@ ErrorRutin:
         Exit Sub
 
 ErrorRutin:
+        If Not iSR Is Nothing Then iSR.Close()
         MsgBox("Az exportálás nem sikerült!", MsgBoxStyle.Critical)
 
     End Sub
@@ -377,8 +378,8 @@ ErrorRutin:
         ' An empty list gives a DataTable with no columns.
         If Not ImportalandoPartnerek Is Nothing And ImportalandoPartnerek.Count > 0 Then
 
-            ' Creates 16 columns named "0" to "15", of which only 0 to 8 are filled. Column 0
-            ' holds Nev, and RekordAzonosito is not written.
+            ' Creates 16 columns named "0" to "15", of which only 0 to 9 are filled. Column 0
+            ' holds RekordAzonosito, matching the indexes LoadXLS reads.
             For i = 0 To 15
                 'dataTable header létrehozása oszlopnévkkel
                 dt.Columns.Add(i.ToString())
@@ -386,15 +387,16 @@ ErrorRutin:
 
             For Each MyPartner In ImportalandoPartnerek
                 dr = dt.NewRow
-                dr(0) = MyPartner.Nev
-                dr(1) = MyPartner.Telepules
-                dr(2) = MyPartner.Cim
-                dr(3) = MyPartner.Irsz
-                dr(4) = MyPartner.Telefonszam
-                dr(5) = MyPartner.Email
-                dr(6) = MyPartner.Megjegyzes1
-                dr(7) = MyPartner.Megjegyzes2
-                dr(8) = MyPartner.Partnerkod
+                dr(0) = MyPartner.RekordAzonosito
+                dr(1) = MyPartner.Nev
+                dr(2) = MyPartner.Telepules
+                dr(3) = MyPartner.Cim
+                dr(4) = MyPartner.Irsz
+                dr(5) = MyPartner.Telefonszam
+                dr(6) = MyPartner.Email
+                dr(7) = MyPartner.Megjegyzes1
+                dr(8) = MyPartner.Megjegyzes2
+                dr(9) = MyPartner.Partnerkod
                 dt.Rows.Add(dr)
             Next
 
@@ -498,8 +500,8 @@ ErrorRutin:
 
             DT = objXLS.GetTable()
 
-            ' Rows are added to the current list, which this method does not clear, unlike LoadXML
-            ' and LoadCSV.
+            ' The current list is replaced, as in LoadXML and LoadCSV.
+            ImportalandoPartnerek = New Collection
             For Each RekCSV In DT.Rows
                 MyPartner = New clsPartner
                 For i = 0 To RekCSV.Table.Columns.Count - 1
