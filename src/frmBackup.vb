@@ -88,7 +88,12 @@ Friend Class frmBackup
 		Else
 			If IO.Directory.Exists(tDestDir.Text) = False Then
                 If MsgBox("A célkönyvtár nem létezik!" & ControlChars.CrLf & "Létre kivánja hozni?", MsgBoxStyle.Question Or MsgBoxStyle.YesNo, "Biztonsági másolat") = MsgBoxResult.Yes Then
-                    System.IO.Directory.CreateDirectory(tDestDir.Text)
+                    Try
+                        System.IO.Directory.CreateDirectory(tDestDir.Text)
+                    Catch ex As Exception
+                        MsgBox("Biztonsági másolat létrehozása sikertelen" & vbCrLf & ex.Message, MsgBoxStyle.Critical, "Biztonsági másolat")
+                        Exit Sub
+                    End Try
                 Else
                     Exit Sub
                 End If
