@@ -467,7 +467,7 @@ Friend Class frmCimiratnyomtatas
                 osszeg_text = OsszegToSzoveg(Convert.ToDouble(szolgaltatasok.DocumentElement.ChildNodes(CInt(asd)).InnerText))
 
                 If Len(osszeg_text) > 35 Then
-                  nev1 = Split(osszeg_text, "-", , CompareMethod.Binary)
+                  nev1 = Split(osszeg_text, "-", 2, CompareMethod.Binary)
                   Call nyomtat("//szolgaltatasok/arufizetes/szoveg", True, False, False, IsSecondPage, "*" & nev1(0) & "-")
                   Call nyomtat("//szolgaltatasok/arufizetes/szoveg2", True, False, False, IsSecondPage, nev1(1) & " * Ft")
                 Else
@@ -561,14 +561,16 @@ Friend Class frmCimiratnyomtatas
           Case Is = 0
             szolgi = "orzesido_0.jpg"
             sz = sz + 1
+            Call ikon("ikon" & sz, IsSecondPage, szolgi, False)
           Case Is = 5
             szolgi = "orzesido_5.jpg"
             sz = sz + 1
+            Call ikon("ikon" & sz, IsSecondPage, szolgi, False)
           Case Is = 10
             szolgi = "orzesido_10.jpg"
             sz = sz + 1
+            Call ikon("ikon" & sz, IsSecondPage, szolgi, False)
         End Select
-        Call ikon("ikon" & sz, IsSecondPage, szolgi, False)
 
         ' Any non-zero idogarancia adds ido.jpg in the next slot.
         Select Case FJ.megallapodasok.idogarancia
@@ -853,13 +855,14 @@ Friend Class frmCimiratnyomtatas
         Case Line.LineType.Vonalkod
           e.Graphics.DrawImage(CurrentLine.Vonalkod, CurrentLine.X, CurrentLine.Y, CurrentLine.Width, CurrentLine.Height)
         Case Line.LineType.Ikon
-          Dim t As New Bitmap(CurrentLine.Value)
-          ' A negative Width is the marker ikon uses for drawing the image unscaled.
-          If CurrentLine.Width < 0 Then
-            e.Graphics.DrawImageUnscaled(t, CurrentLine.X, CurrentLine.Y)
-          Else
-            e.Graphics.DrawImage(t, CurrentLine.X, CurrentLine.Y, CurrentLine.Width, CurrentLine.Height)
-          End If
+          Using t As New Bitmap(CurrentLine.Value)
+            ' A negative Width is the marker ikon uses for drawing the image unscaled.
+            If CurrentLine.Width < 0 Then
+              e.Graphics.DrawImageUnscaled(t, CurrentLine.X, CurrentLine.Y)
+            Else
+              e.Graphics.DrawImage(t, CurrentLine.X, CurrentLine.Y, CurrentLine.Width, CurrentLine.Height)
+            End If
+          End Using
       End Select
       PrintMapIndex = PrintMapIndex + 1
     End While
@@ -933,7 +936,7 @@ Friend Class frmCimiratnyomtatas
         ElseIf kiolvasando.ToString().Length <= 9 Then
           szaz = Kiolvas3(kiolvasando.ToString().Substring(kiolvasando.ToString().Length - 3).Substring(0, 3))
           ezer = Kiolvas3(kiolvasando.ToString().Substring(0, kiolvasando.ToString().Length - 3).Substring(kiolvasando.ToString().Substring(0, kiolvasando.ToString().Length - 3).Length - 3))
-          millio = Kiolvas3(kiolvasando.ToString().Substring(0, kiolvasando.ToString().Length - 6).Substring(kiolvasando.ToString().Substring(0, kiolvasando.ToString().Length - 6).Length - 3))
+          millio = Kiolvas3(kiolvasando.ToString().Substring(0, kiolvasando.ToString().Length - 6))
         ElseIf kiolvasando.ToString().Length > 9 Then
           If kiolvasando.ToString().Length <= 12 Then
             szaz = Kiolvas3(kiolvasando.ToString().Substring(0, kiolvasando.ToString().Length - 9).Substring(kiolvasando.ToString().Substring(0, kiolvasando.ToString().Length - 9).Length - 3))
