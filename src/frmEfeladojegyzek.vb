@@ -103,6 +103,10 @@ Friend Class frmEfeladojegyzek
         feladoID = feladojegyzek.feladok
         pSzamlaszamok = feladojegyzek.szamlaszamok
         IparineglozasParameterek = DbManager_IrasVedettAdatok.GetIrasvedettAdatByID(megallapodas.irasvedett_adatok.id)
+        If String.IsNullOrEmpty(txtcel.Text) Or Not System.IO.Directory.Exists(txtcel.Text) Then
+            MsgBox("A célkönyvtár nem létezik vagy nincs megadva!", MsgBoxStyle.Exclamation, "E-feladójegyzék")
+            Exit Sub
+        End If
         utvonal = utvonal & "\" & AppManager.RemoveInvalidCharFromFolderName(feladoID.nev)
         If Not System.IO.Directory.Exists(utvonal) Then System.IO.Directory.CreateDirectory(utvonal)
         ' Colons are not allowed in Windows folder names, so a time of 14:05:09 becomes 14.05.09.
@@ -172,8 +176,12 @@ Friend Class frmEfeladojegyzek
             listKuldemenyekV2.AddRange((From k In DbManager.DbContext.kuldemenyek Where k.feladojegyzekek.id = CInt(aksak.ie) Order By k.cimzett_nev Select k).ToList)
         Next
         For Each pKuldemeny In listKuldemenyekV2
-            ' Only AlkalmiT is reset for each shipment.
+            ' The per-shipment values below are reset for each shipment.
             AlkalmiT = False
+            ertekcsat = Nothing
+            ertekcim = Nothing
+            arufiz_dij = 0
+            tobbletkuld = Nothing
             szolgaltatas_lekerdezo.LoadXml(pKuldemeny.szolgaltatasok)
 
             specszolg = String.Empty
@@ -450,12 +458,16 @@ Friend Class frmEfeladojegyzek
         Dim linecounter As Single = 30
         e.Graphics.PageUnit = GraphicsUnit.Millimeter
         If BizonylatTexts IsNot Nothing And BizonylatTexts.Count > 0 Then
-            e.Graphics.DrawString("MIDABEX Elektronikus Feladójegyzék Bizonylat", New Font("Arial", 15), Brushes.Black, 60.0F, 10.0F)
+            Using titleFont As New Font("Arial", 15)
+                e.Graphics.DrawString("MIDABEX Elektronikus Feladójegyzék Bizonylat", titleFont, Brushes.Black, 60.0F, 10.0F)
+            End Using
             e.Graphics.DrawLine(New Pen(New SolidBrush(Drawing.Color.Black), 0.3), 10, 20, 200, 20)
-            For Each simple As String In BizonylatTexts
-                e.Graphics.DrawString(simple, New Font("Arial", 12), Brushes.Black, 20.0F, linecounter)
-                linecounter = linecounter + 10
-            Next
+            Using lineFont As New Font("Arial", 12)
+                For Each simple As String In BizonylatTexts
+                    e.Graphics.DrawString(simple, lineFont, Brushes.Black, 20.0F, linecounter)
+                    linecounter = linecounter + 10
+                Next
+            End Using
             e.Graphics.DrawLine(New Pen(New SolidBrush(Drawing.Color.Black), 0.3), 10, 110, 200, 110)
         End If
     End Sub
