@@ -69,27 +69,29 @@ Public Class frmEmailTemplateEditor
 
                 Dim callback As System.Drawing.Image.GetThumbnailImageAbort = New System.Drawing.Image.GetThumbnailImageAbort(AddressOf ThumbnailCallback)
 
-                Dim myBitmap As New Bitmap(OpenFileDialog.FileName)
-                ' Each side is capped on its own, so the aspect ratio can change: 300x200 gives
-                ' 120x90, while 100x60 stays 100x60.
-                Dim myThumbnail As System.Drawing.Image = myBitmap.GetThumbnailImage(CInt(IIf(myBitmap.Width < 120, myBitmap.Width, 120)), CInt(IIf(myBitmap.Height < 90, myBitmap.Height, 90)), callback, IntPtr.Zero)
+                Using myBitmap As New Bitmap(OpenFileDialog.FileName)
+                    ' Each side is capped on its own, so the aspect ratio can change: 300x200 gives
+                    ' 120x90, while 100x60 stays 100x60.
+                    Using myThumbnail As System.Drawing.Image = myBitmap.GetThumbnailImage(CInt(IIf(myBitmap.Width < 120, myBitmap.Width, 120)), CInt(IIf(myBitmap.Height < 90, myBitmap.Height, 90)), callback, IntPtr.Zero)
 
-                ' A new GUID name is used for every upload, so this path normally does not exist
-                ' yet.
-                Dim fileLocation As String = My.Application.Info.DirectoryPath & "\User_Images\" & Guid.NewGuid.ToString & ".jpg"
-                If IO.File.Exists(fileLocation) Then
-                    IO.File.Delete(fileLocation)
-                End If
+                        ' A new GUID name is used for every upload, so this path normally does not exist
+                        ' yet.
+                        Dim fileLocation As String = My.Application.Info.DirectoryPath & "\User_Images\" & Guid.NewGuid.ToString & ".jpg"
+                        If IO.File.Exists(fileLocation) Then
+                            IO.File.Delete(fileLocation)
+                        End If
 
-                ' Saved through a managed stream: GDI+ takes a path as it is, backslashes and all.
-                IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\User_Images")
-                Using logo = IO.File.Create(fileLocation)
-                    myThumbnail.Save(logo, Imaging.ImageFormat.Jpeg)
+                        ' Saved through a managed stream: GDI+ takes a path as it is, backslashes and all.
+                        IO.Directory.CreateDirectory(My.Application.Info.DirectoryPath & "\User_Images")
+                        Using logo = IO.File.Create(fileLocation)
+                            myThumbnail.Save(logo, Imaging.ImageFormat.Jpeg)
+                        End Using
+                        ' The logo path is written to configuration at once, so it stays in effect even if
+                        ' the form is closed with Cancel.
+                        SetConfigData("logo_url", fileLocation, False)
+                        rtbEditor_TextChanged(rtbEditor, New System.EventArgs)
+                    End Using
                 End Using
-                ' The logo path is written to configuration at once, so it stays in effect even if
-                ' the form is closed with Cancel.
-                SetConfigData("logo_url", fileLocation, False)
-                rtbEditor_TextChanged(rtbEditor, New System.EventArgs)
             Catch ex As Exception
                 Throw ex
             End Try
