@@ -84,13 +84,21 @@ Friend Class frmExportGrid
 				Case TFileType.ftCSV
           hasError = Not (AppManager.WriteToFile(strCSV, editFileName.Text))
 				Case TFileType.ftXML
-          Call xmlExport.Save(editFileName.Text)
+          Try
+            Call xmlExport.Save(editFileName.Text)
+          Catch ex As Exception
+            hasError = True
+          End Try
           xmlExport = Nothing
 				Case TFileType.ftXLS
           ' As in frmExportKuldemenyek, the CSV text is read back into rows for the sheet.
           Dim ole As New clsOleXlsManager
           Call AppManager.InitExcel(ole, editFileName.Text)
-          ole.CreateNewXlsFile(AppManager.ReadCSV(strCSV, False))
+          Try
+            ole.CreateNewXlsFile(AppManager.ReadCSV(strCSV, False))
+          Catch ex As Exception
+            hasError = True
+          End Try
 			End Select
 			
 			If hasError Then
