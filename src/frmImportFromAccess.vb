@@ -37,6 +37,7 @@ Public Class frmImportFromAccess
             If Not adatbazis_letrehozasa(Azonosito) Then GoTo EndFunction
             ReszlegesAdatAttoltes(Azonosito)
             AdatAttoltes(Azonosito, True)
+            AppManager.SetConfigData("DB_VERSION", ActualDbVersion, False)
             MessageBox.Show("Az importálandó adatbázis több, eltérő vevőkódú ügyfél adatait tartalmazza ezért csak az utolsó aktív írásvédett adat szerinti cég adatai lettek importálva!" & vbCrLf _
                        & "A régi adatokat tartalmazó adatbázis továbbra is elérhetőek a " & My.Application.Info.DirectoryPath & "\archive\old_midabex_database.mdf helyen!", _
                        "Részleges importálás!", MessageBoxButtons.OK, MessageBoxIcon.Warning)
@@ -75,7 +76,7 @@ EndFunction:
             BuildEntityConnection(pAzonosito & ".sdf")
             ' Read right after the template copy, before AdatAttoltes deletes and reloads
             ' beallitasok, so this holds the template's DB_VERSION rather than the imported one.
-            ' It is written back after a single-client import.
+            ' It is written back after the import.
             ActualDbVersion = DbManager.DbContext.beallitasok.FirstOrDefault(Function(b) b.kulcs = "DB_VERSION").ertek
             ' Quotes are doubled for the SQL literals. Rows(0) has a row because the identifier
             ' was itself read from irasvedett_adatok.
@@ -121,17 +122,18 @@ EndFunction:
         ProgressBar1.Value = 0
         ProgressBar1.Minimum = 0
 
-        Try
-            kapcsolat.Open()
-        Catch ex As Exception
-
-        End Try
+        kapcsolat.Open()
         ' Tables are emptied child-first (kuldemenyek before feladojegyzekek, irasvedett_adatok
         ' last), the reverse of the insert order below, so no row is deleted while rows that
         ' reference it still exist.
         For Each s In tabla_nevek
             parancs.CommandText = "DELETE " & s
-            parancs.ExecuteReader()
+            Try
+                parancs.ExecuteNonQuery()
+            Catch
+                kapcsolat.Close()
+                Throw
+            End Try
         Next
         tabla_nevek.Clear()
         ' Inserts run parent-first: feladojegyzekek reference megallapodasok, feladok and
@@ -176,20 +178,20 @@ EndFunction:
                         ' Non-null dates are written month-first, and every other non-null value
                         ' becomes a quoted string literal with single quotes doubled.
                         If oCol.DataType Is GetType(DateTime) And Not oRow.IsNull(oCol) Then
-                            feltolt += "," & IIf(oRow.IsNull(oCol), "null", "'" & CDate(oRow(oCol)).ToString("MM/dd/yyy HH:mm:ss") & "'")
+                            feltolt += "," & IIf(oRow.IsNull(oCol), "null", "'" & CDate(oRow(oCol)).ToString("MM/dd/yyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "'")
                         Else
                             feltolt += "," & IIf(oRow.IsNull(oCol), "null", "'" & oRow(oCol).ToString.Replace("'", "''") & "'")
                         End If
 
                     Next
                     lekerdez = lekerdez.Replace("(,", "(") & ") "
-                    feltolt = feltolt.Replace("(,", "(") & ") "
+                    feltolt = feltolt.Remove(feltolt.IndexOf("(,") + 1, 1) & ") "
                     cmdText = cmdText & lekerdez & feltolt
                     parancs.CommandText = cmdText
                     ' A failing row is reported and skipped, and the loop goes on with the next
                     ' row, so one bad row does not stop the table.
                     Try
-                        parancs.ExecuteReader()
+                        parancs.ExecuteNonQuery()
                     Catch ex As Exception
                         MsgBox(ex.Message)
                     End Try
@@ -201,6 +203,8 @@ EndFunction:
             kapcsolat.Close()
         Catch ex As Exception
             Throw ex
+        Finally
+            kapcsolat.Close()
         End Try
     End Sub
     ''' <summary>
@@ -291,7 +295,7 @@ EndFunction:
             Dim feladojegyzek = New feladojegyzekek
             feladojegyzek.id = feladoJegyzekRow("id")
             ' Formatting to text and parsing back drops the sub-second part of the opening time.
-            feladojegyzek.datum_nyitas = CDate(CDate(feladoJegyzekRow("datum_nyitas")).ToString("MM/dd/yyy HH:mm:ss"))
+            feladojegyzek.datum_nyitas = Date.Parse(CDate(feladoJegyzekRow("datum_nyitas")).ToString("MM/dd/yyy HH:mm:ss", Globalization.CultureInfo.InvariantCulture), Globalization.CultureInfo.InvariantCulture)
             feladojegyzek.allapot = feladoJegyzekRow("allapot")
             feladojegyzek.datum_zaras = If(Not feladoJegyzekRow.IsNull("datum_zaras"), feladoJegyzekRow("datum_zaras"), Nothing)
             ' The sender and agreement must already be in the maps, which holds only when they
