@@ -68,6 +68,7 @@ Friend Class frmImportalandoKuldemenyekModositasa
         DT.Columns.Add(17)
         Dim rowIdx As Integer = 0
         Dim errorCount As Integer = 0
+        AutomatikusanJavítottRekordok = 0
         KuldemenyTabla.DataSource = KuldemenyImportManager.ImportalandoKuldemenyek
 
 
@@ -126,13 +127,12 @@ Friend Class frmImportalandoKuldemenyekModositasa
         HibasRekordokSzama.Text = "Hibás rekordok száma: " & errorCount
 
         ' -1 marks the first fill of the table, when the initial error count is recorded. Later
-        ' refreshes add to the corrected count instead.
+        ' refreshes show the manual corrections plus the current warnings.
         If OsszesHibaSzama < 0 Then
             JavitottTetelekSzama.Text = "Javított rekordok száma: " & AutomatikusanJavítottRekordok.ToString
             OsszesHibaSzama = errorCount
         Else
-            JavitottRekordokSzama += AutomatikusanJavítottRekordok
-            JavitottTetelekSzama.Text = "Javított rekordok száma: " & JavitottRekordokSzama
+            JavitottTetelekSzama.Text = "Javított rekordok száma: " & (JavitottRekordokSzama + AutomatikusanJavítottRekordok)
         End If
 
         ErrorMessage.Text = hibauzenet
@@ -190,10 +190,8 @@ Friend Class frmImportalandoKuldemenyekModositasa
         End If
         FileSaveDialogSave.Title = "Adja meg az export állományt"
 
-        FileSaveDialogSave.ShowDialog()
-
-        ' An empty file name ends the export without writing anything.
-        If FileSaveDialogSave.FileName = "" Then
+        ' Cancel or an empty file name ends the export without writing anything.
+        If FileSaveDialogSave.ShowDialog() <> System.Windows.Forms.DialogResult.OK OrElse FileSaveDialogSave.FileName = "" Then
 
             Exit Sub
         End If
@@ -399,8 +397,7 @@ Friend Class frmImportalandoKuldemenyekModositasa
         ' after the re-check.
         If (error_volt And rekord.ImportalasErrorMessage = "") Then
             JavitottRekordokSzama += 1
-            JavitottRekordokSzama += AutomatikusanJavítottRekordok
-            JavitottTetelekSzama.Text = "Javított rekordok száma: " & JavitottRekordokSzama
+            JavitottTetelekSzama.Text = "Javított rekordok száma: " & (JavitottRekordokSzama + AutomatikusanJavítottRekordok)
         End If
     End Sub
 
