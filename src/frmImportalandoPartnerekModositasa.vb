@@ -118,9 +118,7 @@ Friend Class frmImportalandoPartnerekModositasa
         End If
 
         FileSaveDialogSave.Title = "Adja meg az export állományt"
-        FileSaveDialogSave.ShowDialog()
-
-        If FileSaveDialogSave.FileName = "" Then
+        If FileSaveDialogSave.ShowDialog() <> System.Windows.Forms.DialogResult.OK OrElse FileSaveDialogSave.FileName = "" Then
             Exit Sub
         End If
 
@@ -221,7 +219,7 @@ Friend Class frmImportalandoPartnerekModositasa
                 End If
             Case Oszlopok.Cim
                 Part.Cim = AppManager.InputBoxEx("Cím módosítása", "Cím:", Part.Cim)
-                ParnerekTabla.Rows.Item(Sor).Cells(Oszlopok.Telepules).Value = Part.Cim
+                ParnerekTabla.Rows.Item(Sor).Cells(Oszlopok.Cim).Value = Part.Cim
                 AdatokUjraellenorzese()
             Case Oszlopok.Email
                 Dim str As String
