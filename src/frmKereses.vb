@@ -171,8 +171,8 @@ Friend Class frmKereses
 		Dim i As Integer
 		Dim Sor As clsKeresesiEredmeny
 		
-		' True means append to an existing file. Encoding.Default is the system ANSI code page.
-		Writer = New System.IO.StreamWriter(Filename, True, System.Text.Encoding.Default)
+		' False means an existing file is overwritten. Encoding.Default is the system ANSI code page.
+		Writer = New System.IO.StreamWriter(Filename, False, System.Text.Encoding.Default)
 		
 		FolymatJelzo.Minimum = 0
 		FolymatJelzo.Value = 0
