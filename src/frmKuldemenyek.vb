@@ -405,6 +405,7 @@ Friend Class frmKuldemenyek
                 If Not lastIDstr.Equals(prevMaxID) Then
                     IDstr = If(String.IsNullOrEmpty(IDstr), IDstr & lastIDstr, IDstr & "," & lastIDstr)
                     logikai_tobb = True
+                    prevMaxID = lastIDstr
                 End If
 
             End If
@@ -532,9 +533,8 @@ Friend Class frmKuldemenyek
 
         Select Case KeyCode
             Case System.Windows.Forms.Keys.F3
-                ' F3 starts the search from the row after the current one. It throws if no cell is
-                ' selected.
-                colSearchFrom = dgvKuldemenyek.SelectedCells(0).RowIndex + 1
+                ' F3 starts the search from the row after the current one.
+                If dgvKuldemenyek.SelectedCells.Count > 0 Then colSearchFrom = dgvKuldemenyek.SelectedCells(0).RowIndex + 1
                 editFind_TextChanged(editFind, New System.EventArgs)
             Case System.Windows.Forms.Keys.Escape
                 editFind.Text = ""
