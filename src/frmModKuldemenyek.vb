@@ -22,6 +22,7 @@ Friend Class frmModKuldemenyek
 
     Private Sub btnOK_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnOK.Click
         Dim Objekt As System.Windows.Forms.Control
+        Result = Nothing
         For Each Objekt In Me.Controls
             If (TypeName(Objekt) = "CheckBox") Then
                 Dim cb As CheckBox = DirectCast(Objekt, CheckBox)
@@ -33,7 +34,7 @@ Friend Class frmModKuldemenyek
             End If
         Next Objekt
 
-        ' With nothing ticked, Result is never assigned and stays Nothing.
+        ' With nothing ticked, Result stays Nothing.
         If (Not String.IsNullOrEmpty(Result)) AndAlso Result.Chars(Result.Length - 1) = "," Then
             Result = Microsoft.VisualBasic.Left(Result, Len(Result) - 1)
         End If
