@@ -54,7 +54,7 @@ Partial Class frmNewKuldemeny
                     If akt_partneretmp Is Nothing Then
                         akt_partner.partnerkod = Trim(editPartnerkod.Text)
                     Else
-                        If Not akt_partneretmp Is Nothing And Not akt_partneretmp.id = akt_partner.id Then akt_partner.partnerkod = Trim(editPartnerkod.Text)
+                        If Not akt_partneretmp Is Nothing And akt_partneretmp.id = akt_partner.id Then akt_partner.partnerkod = Trim(editPartnerkod.Text)
                     End If
 
 
@@ -186,6 +186,7 @@ Partial Class frmNewKuldemeny
                 If MsgBox(msg, style, "Küldemények módosítása") = MsgBoxResult.Yes Then
                     Dim printed_ch As Boolean = False
                     Dim id_partner_kod As String = ""
+                    Dim uj_partner As Boolean = False
                     Dim old_cimirat As String
 
                     Dim old_adat_nev As String
@@ -212,7 +213,7 @@ Partial Class frmNewKuldemeny
 
                     If Not back Then
                         MsgBox("Nincs szabad ragszámtartomány!", MsgBoxStyle.Critical, "Küldemény rögzítés / módosítás")
-                        Rogzit = back
+                        Rogzit = back : Exit Function
                     Else
 
                         old_adat_nev = akt_kuldemeny.cimzett_nev
@@ -315,10 +316,12 @@ Partial Class frmNewKuldemeny
                             akt_partner = New partnerek
                             akt_partner.partnerkod = String.Empty
                             If (Not String.IsNullOrEmpty(editPartnerkod.Text)) And DbManager_Partnerek.GetPartnerByPartnerKod(editPartnerkod.Text) Is Nothing Then akt_partner.partnerkod = editPartnerkod.Text
+                            uj_partner = True
                         ElseIf MsgBox("Címzett adatai megváltoztak!" & vbCrLf & _
                                        "Kívánja módosítani a partnertörzsben is?" & vbCrLf & _
                                        "Ha nem, akkor új partnerként kerül rögzítésre.", MsgBoxStyle.Question + MsgBoxStyle.YesNo, "Küldemény rögzítés") = vbNo Then
                             akt_partner = New partnerek
+                            uj_partner = True
                             akt_partner.partnerkod = String.Empty
                             If Not String.IsNullOrEmpty(editPartnerkod.Text) And DbManager_Partnerek.GetPartnerByPartnerKod(editPartnerkod.Text) Is Nothing Then akt_partner.partnerkod = editPartnerkod.Text
                         Else
@@ -329,7 +332,7 @@ Partial Class frmNewKuldemeny
                                 If akt_partnerkod Is Nothing Then
                                     akt_partner.partnerkod = Trim(editPartnerkod.Text)
                                 Else
-                                    If Not akt_partnerkod Is Nothing And Not akt_partnerkod.id = akt_partner.id Then akt_partner.partnerkod = Trim(editPartnerkod.Text)
+                                    If Not akt_partnerkod Is Nothing And akt_partnerkod.id = akt_partner.id Then akt_partner.partnerkod = Trim(editPartnerkod.Text)
                                 End If
 
                             End If
@@ -341,6 +344,7 @@ Partial Class frmNewKuldemeny
                         akt_partner.cim = editCim.Text
                         akt_partner.email = editEmail.Text
                         akt_partner.telefon = editTelefon.Text
+                        If uj_partner Then DbManager_Partnerek.SavePartner(akt_partner)
                     Else
                         akt_partner = partnerek_list(0)
                         ' The code is replaced only when a non-empty, different code was typed.
@@ -350,7 +354,7 @@ Partial Class frmNewKuldemeny
                             If akt_partnertmp Is Nothing Then
                                 akt_partner.partnerkod = Trim(editPartnerkod.Text)
                             Else
-                                If Not akt_partnertmp Is Nothing And Not akt_partnertmp.id = akt_partner.id Then akt_partner.partnerkod = Trim(editPartnerkod.Text)
+                                If Not akt_partnertmp Is Nothing And akt_partnertmp.id = akt_partner.id Then akt_partner.partnerkod = Trim(editPartnerkod.Text)
                             End If
                         End If
                     End If
@@ -460,8 +464,8 @@ Partial Class frmNewKuldemeny
                         Next
 
                         If back Then
-                            If Not szoge_xml2.SelectSingleNode("tobbkuld") Is Nothing Then
-                                szoge_xml2.SelectSingleNode("tobbkuld").InnerText = If(Not CheckTobbKuld(), "0", "1")
+                            If Not data_root.SelectSingleNode("tobbkuld") Is Nothing Then
+                                data_root.SelectSingleNode("tobbkuld").InnerText = If(Not CheckTobbKuld(), "0", "1")
                             End If
                             ' The shipment is saved only when the fee recalculation succeeds.
                             If AppManager.ReCalcDij(szoge_xml2, xmlDijtablazat, "D") Then
