@@ -366,7 +366,7 @@ Partial Friend Class frmNewKuldemeny
     End Sub
 
     Private Sub editNev_Leave(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles editNev.Leave
-        cmbNev.Text = Trim(cmbNev.Text)
+        editNev.Text = Trim(editNev.Text)
         editNev_TextChanged(editNev, New System.EventArgs())
     End Sub
 
