@@ -39,7 +39,7 @@ Partial Class frmNewKuldemeny
                     End If
                     If Not String.IsNullOrEmpty(sOsszSuly_text) Then
                         ' The stored weights plus this one may total at most 1000000.
-                        If CInt(sOsszSuly_text) + CInt(editSuly.Text) > 1000000 Then
+                        If CInt(sOsszSuly_text) + CInt(Math.Round(Val(editSuly.Text))) > 1000000 Then
                             editSuly.BackColor = errorColor
                             _IsValid = False
                         End If
