@@ -100,7 +100,7 @@ Partial Friend Class frmNewKuldemeny
         ResultXml = New XmlDocument
         Cimhelyek = DbManager.GetKuldemenyCimhelyByFeladoJegyzekID(IDfj)
 
-        frameK_EFC.Enabled = lstIDk.Count <= 1
+        frameK_EFC.Enabled = Not IsMultiSelect
         cbK_EFC.Enabled = frameK_EFC.Enabled
         _rbK_EFC_0.Enabled = frameK_EFC.Enabled
         _rbK_EFC_1.Enabled = frameK_EFC.Enabled
