@@ -353,7 +353,7 @@ Partial Class frmPartnerek
     '
     'ugyfeladat2
     '
-    Me.ugyfeladat2.DataPropertyName = "ugyfleadat2"
+    Me.ugyfeladat2.DataPropertyName = "ugyfeladat2"
     Me.ugyfeladat2.HeaderText = "Ügyfél adat 2"
     Me.ugyfeladat2.Name = "ugyfeladat2"
     Me.ugyfeladat2.ReadOnly = True
