@@ -61,10 +61,10 @@ Friend Class frmPartnerek
 
       ReloadGrid()
 
-      If idt > 0 Then GotoID(idt, colIndex)
-
       ' ReloadGrid shows every partner, so an active search is applied again.
       If Not String.IsNullOrEmpty(editFind.Text) Then editFind_TextChanged(editFind, New System.EventArgs)
+
+      If idt > 0 Then GotoID(idt, colIndex)
 
       MsgBox("Partner törölve!", MsgBoxStyle.Information, "Partner törlése")
 
@@ -77,18 +77,20 @@ Friend Class frmPartnerek
     form.ShowDialog()
     ReloadGrid()
     If Not String.IsNullOrEmpty(editFind.Text) Then editFind_TextChanged(editFind, New System.EventArgs)
+    form.Dispose()
     form = Nothing
 
   End Sub
   Private Sub btnModify_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnModify.Click
 
     If frmNewPartner.MyShow(dgvPartnerek.Rows(dgvPartnerek.SelectedCells(0).RowIndex).Cells(0).Value, Me) = Windows.Forms.DialogResult.OK Then
-      ' Selection is restored by row position and column, not by id.
+      ' Selection is restored by the partner's id and column.
       Dim rowID As Short = CShort(dgvPartnerek.SelectedCells(0).RowIndex)
       Dim colID As Short = CShort(dgvPartnerek.SelectedCells(0).ColumnIndex)
+      Dim idt As Integer = dgvPartnerek.Rows(rowID).Cells(0).Value
       ReloadGrid()
       If Not String.IsNullOrEmpty(editFind.Text) Then editFind_TextChanged(editFind, New System.EventArgs)
-      dgvPartnerek.Rows(rowID).Cells(colID).Selected = True
+      GotoID(idt, colID)
     End If
 
   End Sub
@@ -122,7 +124,8 @@ Friend Class frmPartnerek
 
     Dim partnerList As New List(Of partnerek)
     Dim contains As Boolean
-    Dim colIndex As Integer = dgvPartnerek.SelectedCells(0).ColumnIndex
+    Dim colIndex As Integer = 1
+    If dgvPartnerek.SelectedCells.Count > 0 Then colIndex = dgvPartnerek.SelectedCells(0).ColumnIndex
 
     ' The full list is reloaded first so that every search starts from all partners rather than
     ' from the previous result.
@@ -156,7 +159,7 @@ Friend Class frmPartnerek
     Dim Shift As Short = eventArgs.KeyData \ &H10000
     Select Case KeyCode
       Case System.Windows.Forms.Keys.F3
-        colSearchFrom = dgvPartnerek.SelectedCells(0).RowIndex + 1
+        If dgvPartnerek.SelectedCells.Count > 0 Then colSearchFrom = dgvPartnerek.SelectedCells(0).RowIndex + 1
         editFind_TextChanged(editFind, New System.EventArgs)
       Case System.Windows.Forms.Keys.Escape
         editFind.Text = ""
