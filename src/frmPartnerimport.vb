@@ -154,6 +154,7 @@ Friend Class frmPartnerimport
 			MsgBox("Az exportálás sikerült!", MsgBoxStyle.Information)
 			Return True
 		Catch LastEx
+			If SW IsNot Nothing Then SW.Close()
 			MsgBox("Az exportálás nem sikerült!" & vbCrLf & LastEx.Message, MsgBoxStyle.Critical)
 		End Try
 	End Function
