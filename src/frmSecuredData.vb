@@ -319,7 +319,7 @@ Friend Class frmSecuredData
             '--------------------------------------
             'feladójegyzék nyitva van, BÉ nem lehet
             dt = DbManager.ExecuteStringQuery("SELECT count(id) as darab FROM feladojegyzekek WHERE allapot = 'N'", Nothing)
-            If dt(0).Item("darab") > 0 Then
+            If dt.Rows(0).Item("darab") > 0 Then
                 dt = Nothing
                 MsgBox("Írásvédett adat feltöltése nem engedélyezett, amíg van nyitott feladójegyzék!", MsgBoxStyle.Critical, "Írásvédett adat feltöltése")
                 Exit Sub
