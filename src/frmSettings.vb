@@ -37,6 +37,7 @@ Friend Class frmSettings
                 AppManager.SetConfigData(c.Tag, CType(c, TextBox).Text, True)
 			End If
 		Next 
+		ModalResult = System.Windows.Forms.DialogResult.OK
 		Me.Close()
     End Sub
 
