@@ -3,7 +3,7 @@ Partial Friend Class frmSettingsEMail
     Dim ModalResult As System.Windows.Forms.DialogResult
 
     Function MyShow(ByRef iParent As System.Windows.Forms.Form) As System.Windows.Forms.DialogResult
-        ShowDialog()
+        Return ShowDialog()
     End Function
 
     Private Sub btnCancel_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles btnCancel.Click
