@@ -527,7 +527,7 @@ Public Class clsBarCode
           oCol.Add(CharBarData(j))
           ' Each value is weighted by its 1-based position. For "A" (value 33) the sum is 104 +
           ' 33*1 = 137.
-          lSum = lSum + CLng(CharNumber(j)) * (i + 1)
+          lSum = lSum + CLng(CharNumber(j)) * (oCol.Count - 1)
           Exit For
         End If
 
@@ -623,7 +623,7 @@ Public Class clsBarCode
         wSuffix = g.MeasureString(sSuffix, FontU).Width
         wSerial = g.MeasureString(sSerial, FontU).Width
         wLast6 = g.MeasureString(sLast6, Font).Width
-        wTotal = g.MeasureString(sLast6, Font).Width
+        wTotal = g.MeasureString(sEnd, Font).Width
 
         wLeft = CInt(((lWidth + 30) - wFirst2 - wMidDate - wSuffix - wSerial - wLast6 - wTotal) / 2)
 
@@ -647,9 +647,10 @@ Public Class clsBarCode
 
       Else
         ' The text is drawn inside a box at x 0 that is the full image width and 16 px high.
-        g.DrawString(sBarData, New Font("Arial", 10), Brushes.Black, New Rectangle(0, lMinY, lWidth + 30, iHRHeight))
+        Font = New Font("Arial", 10)
+        g.DrawString(sBarData, Font, Brushes.Black, New Rectangle(0, lMinY, lWidth + 30, iHRHeight))
         If eHR = eHumanReadable.Both Then
-          g.DrawString(sBarData, New Font("Arial", 10), Brushes.Black, New Rectangle(0, lHeight - iHRHeight, lWidth + 30, iHRHeight))
+          g.DrawString(sBarData, Font, Brushes.Black, New Rectangle(0, lHeight - iHRHeight, lWidth + 30, iHRHeight))
         End If
 
       End If
@@ -685,6 +686,12 @@ Public Class clsBarCode
     ' them.
     out.UnlockBits(bmData2)
     Bmp.UnlockBits(bmData)
+    g.Dispose()
+    brushBlue.Dispose()
+    brushRed.Dispose()
+    If Font IsNot Nothing Then Font.Dispose()
+    If FontU IsNot Nothing Then FontU.Dispose()
+    Bmp.Dispose()
 
     ' Every call overwrites this file. If the write fails, it throws before the bitmap is
     ' returned.
