@@ -157,7 +157,9 @@ Public Class frmTertivevenynyomtatas
         Dim k As kuldemenyek = NyomtatandoKuldemenyek(counter)
         ragszam = AppManager.ragszam_full(k.feladojegyzekek.id, k.id)
         ' The barcode image is scaled into a 70 x 8 mm box whatever its pixel size.
-        e.Graphics.DrawImage(Code128Rendering.MakeBarcodeImage(ragszam, 1, True), CSng(SettingsXML.SelectSingleNode("//vonalkod/pozicio/x").InnerText) + offsetx, CSng(SettingsXML.SelectSingleNode("//vonalkod/pozicio/y").InnerText) + offsety, 70.0!, 8.0!)
+        Using barcode As Image = Code128Rendering.MakeBarcodeImage(ragszam, 1, True)
+            e.Graphics.DrawImage(barcode, CSng(SettingsXML.SelectSingleNode("//vonalkod/pozicio/x").InnerText) + offsetx, CSng(SettingsXML.SelectSingleNode("//vonalkod/pozicio/y").InnerText) + offsety, 70.0!, 8.0!)
+        End Using
 
         Nyomtat(ragszam, "//ragszam", e, offsetx, offsety)
         Nyomtat(k.feladojegyzekek.megallapodasok.irasvedett_adatok.azonosito, "//azonosito", e, offsetx, offsety)
@@ -199,8 +201,9 @@ Public Class frmTertivevenynyomtatas
     Private Sub Nyomtat(ByVal text As String, ByVal node As String, ByVal e As System.Drawing.Printing.PrintPageEventArgs, ByVal x As Single, ByVal y As Single)
         ' Every node passed here needs betu/nev, betu/meret, pozicio/x and pozicio/y children in
         ' the layout, or the lookup throws.
-        Dim f As New Font(SettingsXML.SelectSingleNode(node & "/betu/nev").InnerText, CSng(SettingsXML.SelectSingleNode(node & "/betu/meret").InnerText), FontStyle.Regular, Drawing.GraphicsUnit.Millimeter)
-        e.Graphics.DrawString(text, f, Brushes.Black, CSng(SettingsXML.SelectSingleNode(node & "/pozicio/x").InnerText) + x, CSng(SettingsXML.SelectSingleNode(node & "/pozicio/y").InnerText) + y)
+        Using f As New Font(SettingsXML.SelectSingleNode(node & "/betu/nev").InnerText, CSng(SettingsXML.SelectSingleNode(node & "/betu/meret").InnerText), FontStyle.Regular, Drawing.GraphicsUnit.Millimeter)
+            e.Graphics.DrawString(text, f, Brushes.Black, CSng(SettingsXML.SelectSingleNode(node & "/pozicio/x").InnerText) + x, CSng(SettingsXML.SelectSingleNode(node & "/pozicio/y").InnerText) + y)
+        End Using
     End Sub
 
     Dim counter As Integer = 0
