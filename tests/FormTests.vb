@@ -49,6 +49,19 @@ Public Class FormTests
         Assert.Equal({"Kiss Éva|CU4024AB0000101" & AppManager.GetCdvFromRagszam(101) & "6720001500|TV,UV|Nincs nyomtatva"}, rows.ToArray())
     End Sub
 
+    ''' <summary>Shows the list's items window, does first there what is given, then modifies the first row, which is
+    ''' confirmed.</summary>
+    Private Shared Sub ModifyFirstRow(ByVal ui As Ui, ByVal fj As feladojegyzekek, Optional ByVal first As Action(Of frmKuldemenyek) = Nothing)
+        ui.On(Of frmKuldemenyek)(Sub(f)
+                                     If first IsNot Nothing Then first(f)
+                                     f.dgvKuldemenyek.CurrentCell = f.dgvKuldemenyek.Rows(0).Cells(3)
+                                     f.btnModify.PerformClick()
+                                     f.Close()
+                                 End Sub)
+        Forms.frmKuldemenyek.MyShow(CObj(fj.id), Nothing)
+        Assert.Equal({"Biztosan módosítja a tételt?"}, ui.Texts.ToArray())
+    End Sub
+
     ''' <summary>Items to Kiss Éva as the items window makes them: a new one (400 g, occasional recipient), then "+ csomag" on
     ''' it (weight given), then the first row modified without the occasional recipient. Returns each item's type and fee.</summary>
     Private Shared Function NewPlusModify(ByVal megallapodas As String, ByVal suly As String) As String()
@@ -67,15 +80,10 @@ Public Class FormTests
                                           End If
                                           f.btnOK.PerformClick()
                                       End Sub)
-            ui.On(Of frmKuldemenyek)(Sub(f)
-                                         f.btnNew.PerformClick()
-                                         f.btnPlusCsomag.PerformClick()
-                                         f.dgvKuldemenyek.CurrentCell = f.dgvKuldemenyek.Rows(0).Cells(3)
-                                         f.btnModify.PerformClick()
-                                         f.Close()
-                                     End Sub)
-            Forms.frmKuldemenyek.MyShow(CObj(fj.id), Nothing)
-            Assert.Equal({"Biztosan módosítja a tételt?"}, ui.Texts.ToArray())
+            ModifyFirstRow(ui, fj, Sub(f)
+                                       f.btnNew.PerformClick()
+                                       f.btnPlusCsomag.PerformClick()
+                                   End Sub)
         End Using
         Return DbManager.DbContext.kuldemenyek.OrderBy(Function(k) k.id).ToList().Select(Function(k) k.tipus & " " & k.dij_osszesen).ToArray()
     End Function
@@ -142,6 +150,19 @@ Public Class FormTests
             Assert.Equal({"Kijelölt tételek száma: 2", "Biztosan törli a küldeményt/küldeményeket?", "2 küldemény törölve!"}, ui.Texts.ToArray())
         End Using
         Assert.Equal("Kiss Éva", shown)
+    End Sub
+
+    <Fact>
+    Sub ItemModifiedToANewRecipientAddsThePartner()
+        Dim fj = ThreeItems()
+        Using ui As New Ui
+            ui.On(Of frmNewKuldemeny)(Sub(f)
+                                          f.editNev.Text = "Kovács Péter"
+                                          f.btnOK.PerformClick()
+                                      End Sub)
+            ModifyFirstRow(ui, fj)
+        End Using
+        Assert.Equal({"Kovács Péter|6720|Szeged"}, DbManager.DbContext.partnerek.ToList().Select(Function(p) p.nev & "|" & p.irsz & "|" & p.telepules).ToArray())
     End Sub
 
     <Fact>

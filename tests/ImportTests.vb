@@ -44,6 +44,42 @@ Public Class ImportTests
     End Sub
 
     <Fact>
+    Sub ItemImportCorrectionWindowCountsTheCorrectionsAndExportsItsRows()
+        Dim fj = NewOpenList()
+        Dim file = CsvFile("""1"";""Kiss Éva"";""6720"";""Szeged"";""Kárász u. 1."";""400"";""0"";""22000"";""15000"";"""";""ALA,ENY,UV""",
+                           """2"";""Nagy Ádám"";""9999"";""Szeged"";""Fő u. 2."";""1500"";""0"";""0"";""0"";"""";""""")
+        Dim export = Path.GetTempFileName() & ".xml"
+        Dim counts As New List(Of String)
+        Using ui As New Ui
+            ui.Files.Enqueue(export)
+            ui.On(Of frmExportKuldemenyek)(Sub(f)
+                                               f.rbImport.Checked = True
+                                               f.rbFileType_CSV.Checked = True
+                                               f.editFileName.Text = file
+                                               f.btnStart.PerformClick()
+                                               f.Close()
+                                           End Sub)
+            ui.On(Of frmTelepulesValasztas)(Sub(f)
+                                                f.editIrsz.Text = "6720"
+                                                f.btnOK.PerformClick()
+                                            End Sub)
+            ui.On(Of frmImportalandoKuldemenyekModositasa)(Sub(f)
+                                                                counts.Add(f.JavitottTetelekSzama.Text)
+                                                                Ui.DoubleClick(f.KuldemenyTabla, 2, 1)
+                                                                counts.Add(f.JavitottTetelekSzama.Text)
+                                                                f.rbXml.Checked = True
+                                                                f.Export.PerformClick()
+                                                                f.Close()
+                                                            End Sub)
+            Forms.frmExportKuldemenyek.MyShow(fj.id, Nothing)
+            Assert.Equal({"Az exportálás sikerült!"}, ui.Texts.ToArray())
+        End Using
+        ' The first row's fee was corrected on loading, the second row's postcode by hand.
+        Assert.Equal({"Javított rekordok száma: 1", "Javított rekordok száma: 2"}, counts.ToArray())
+        Assert.Equal({"Kiss Éva", "Nagy Ádám"}, XDocument.Load(export).Root.Elements("sor").Select(Function(r) r.Element("nev").Value).ToArray())
+    End Sub
+
+    <Fact>
     Sub XlsIsReadBackWithTheCellsItWasWrittenWith()
         Dim t As New DataTable
         For Each c In {"0", "1", "2"}

@@ -148,15 +148,25 @@ Public Class PartnerTests
         Dim file = Path.GetTempFileName() & ".csv"
         IO.File.WriteAllLines(file, {"1;Kiss Éva;Szeged;Kárász u. 1.;9999;;;;;P1", "2;Nagy Ádám;Szeged;Fő u. 2.;6720;;;;;P2"})
         Dim export = Path.GetTempFileName() & ".csv"
+        Dim xls = Path.GetTempFileName() & ".xls"
         Using ui As New Ui
-            ui.Files.Enqueue(export)
+            For Each e In {export, export, xls}
+                ui.Files.Enqueue(e)
+            Next
             ui.On(Of frmImportalandoPartnerekModositasa)(Sub(f)
+                                                              f.Export.PerformClick()
+                                                              f.Export.PerformClick()
+                                                              f.ExportalasTipusaXls.Checked = True
                                                               f.Export.PerformClick()
                                                               f.Close()
                                                           End Sub)
             ImportExport(ui, True, file)
-            Assert.Equal({"Az exportálás sikerült!"}, ui.Texts.ToArray())
+            Assert.Equal({"Az exportálás sikerült!", "Az exportálás sikerült!"}, ui.Texts.Where(Function(t) Not t.Contains("already exists")).ToArray())
         End Using
+        ' Exported twice into one file, the rows stand there once; the sheet loads back field by field, twice over.
         Assert.Equal(2, IO.File.ReadAllLines(export).Where(Function(l) l.Contains("Szeged")).Count())
+        Dim m As New clsPartnerImportManager
+        Assert.True(m.LoadXLS(xls) And m.LoadXLS(xls))
+        Assert.Equal({"Kiss Éva|Szeged|P1", "Nagy Ádám|Szeged|P2"}, m.ImportalandoPartnerek.Cast(Of clsPartner)().Select(Function(p) p.Nev & "|" & p.Telepules & "|" & p.Partnerkod).ToArray())
     End Sub
 End Class

@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ''' <summary>
 ''' Drives the program's windows from a timer while the code under test holds them open: a window type given to On gets
-''' its action each time it shows; every message box is answered Yes, and its text is kept.
+''' its action each time it shows; every message box is answered Yes (OK where it asks OK or Cancel), and its text is kept.
 ''' </summary>
 Public Class Ui
     Implements IDisposable
@@ -39,11 +39,16 @@ Public Class Ui
             If name = "MessageBoxForm" Then
                 Handled(f)
                 Texts.Add(CStr(f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f)))
-                f.DialogResult = DialogResult.Yes
+                Dim buttons = CType(f.GetType().GetField("msgbox_buttons", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(f), MessageBoxButtons)
+                f.DialogResult = If(buttons = MessageBoxButtons.OKCancel, DialogResult.OK, DialogResult.Yes)
             ElseIf name = "DialogForm" AndAlso Files.Count > 0 Then
                 Handled(f)
-                f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = Files.Dequeue()
-                f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                ' Answered from the message queue: Save may ask whether to overwrite, and that box must not stop this timer.
+                Dim file = Files.Dequeue()
+                f.BeginInvoke(Sub()
+                                  f.Controls.OfType(Of ComboBox)().First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.DropDownStyle = ComboBoxStyle.DropDown).Text = file
+                                  f.Controls.OfType(Of Button)().First(Function(b) b.Text = "Save" OrElse b.Text = "Open").PerformClick()
+                              End Sub)
             ElseIf _actions.ContainsKey(name) Then
                 Handled(f)
                 ' Run from the message queue, not inside Tick: a window the action opens must not stop this timer. A window
