@@ -2,7 +2,7 @@ Imports System.Reflection
 Imports midabex
 Imports appCore
 
-''' <summary>The partner jobs, from the partners window (J08-J12).</summary>
+''' <summary>The partner jobs, from the partners window.</summary>
 Public Class PartnerTests
 
     Private Shared Function Names() As String()

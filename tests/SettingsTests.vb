@@ -1,7 +1,7 @@
 Imports midabex
 Imports appCore
 
-''' <summary>The settings jobs and the company's own data (J02-J07, J16, J20-J24, J43).</summary>
+''' <summary>The settings jobs and the company's own data.</summary>
 Public Class SettingsTests
 
     <Fact>

@@ -1,7 +1,7 @@
 Imports midabex
 Imports appCore
 
-''' <summary>The jobs that the first commit's slips touch (issue 7).</summary>
+''' <summary>The jobs that slips in the given code touched.</summary>
 Public Class SlipTests
 
     <Fact>
