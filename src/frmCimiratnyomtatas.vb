@@ -226,11 +226,11 @@ Friend Class frmCimiratnyomtatas
     Dim szolgi As String
     Dim osszeg_text As String
     Dim nev1 As Object
-    Dim asd As Object
+    Dim szolgIndex As Integer
     Dim multi_stream As Object
     Dim FJ As feladojegyzekek
 
-    Dim ttt As String = String.Empty
+    Dim dijszamitasTipus As String = String.Empty
     Dim kuldIDlista As String = String.Empty
 
     Email = AppManager.GetConfigData("CNYOMTATAS_EMAIL", False)
@@ -268,7 +268,7 @@ Friend Class frmCimiratnyomtatas
       FJ.megallapodasokReference.Load()
       FJ.feladokReference.Load()
 
-      ttt = FJ.megallapodasok.dsz_mod
+      dijszamitasTipus = FJ.megallapodasok.dsz_mod
 
     End If
 
@@ -448,23 +448,23 @@ Friend Class frmCimiratnyomtatas
         ' this XML, followed by the orzesi_ido and idogarancia icons. sz is the slot number of the
         ' icon placed last.
         szolgaltatasok.LoadXml(Record("szolgaltatasok"))
-        asd = 0
+        szolgIndex = 0
         sz = 0
 
-        Do While asd < szolgaltatasok.DocumentElement.ChildNodes.Count
-          Select Case szolgaltatasok.DocumentElement.ChildNodes(CInt(asd)).Name
+        Do While szolgIndex < szolgaltatasok.DocumentElement.ChildNodes.Count
+          Select Case szolgaltatasok.DocumentElement.ChildNodes(szolgIndex).Name
             Case "K_UV_OSSZEG"
               ' Only the exact text "0" counts as not requested. Any other text, including an
               ' empty one, is treated as set, here and in the cases below.
-              If szolgaltatasok.DocumentElement.ChildNodes(CInt(asd)).InnerText <> "0" Then
-                osszeg_text = "UTÁNVÉTEL:  ***" & AppManager.FillCharL(szolgaltatasok.DocumentElement.ChildNodes(CInt(asd)).InnerText, 6, "0"c) & "*** Ft"
+              If szolgaltatasok.DocumentElement.ChildNodes(szolgIndex).InnerText <> "0" Then
+                osszeg_text = "UTÁNVÉTEL:  ***" & AppManager.FillCharL(szolgaltatasok.DocumentElement.ChildNodes(szolgIndex).InnerText, 6, "0"c) & "*** Ft"
                 Call nyomtat("//szolgaltatasok/arufizetes/osszeg", True, False, False, IsSecondPage, osszeg_text)
 
                 ' Words longer than 35 characters are broken at the first hyphen. OsszegToSzoveg
                 ' puts hyphens after the ezer and millió groups when a lower group follows. 2345
                 ' gives "kettőezer-háromszáznegyvenőt" (28 characters), printed on one line as
                 ' "*kettőezer-háromszáznegyvenőt* Ft".
-                osszeg_text = OsszegToSzoveg(Convert.ToDouble(szolgaltatasok.DocumentElement.ChildNodes(CInt(asd)).InnerText))
+                osszeg_text = OsszegToSzoveg(Convert.ToDouble(szolgaltatasok.DocumentElement.ChildNodes(szolgIndex).InnerText))
 
                 If Len(osszeg_text) > 35 Then
                   nev1 = Split(osszeg_text, "-", 2, CompareMethod.Binary)
@@ -474,54 +474,54 @@ Friend Class frmCimiratnyomtatas
                   Call nyomtat("//szolgaltatasok/arufizetes/szoveg", True, False, False, IsSecondPage, "*" & osszeg_text & "* Ft")
                 End If
               Else
-                osszeg_text = "UTÁNVÉTEL:  ***" & AppManager.FillCharL(szolgaltatasok.DocumentElement.ChildNodes(CInt(asd)).InnerText, 6, "0"c) & "*** Ft"
+                osszeg_text = "UTÁNVÉTEL:  ***" & AppManager.FillCharL(szolgaltatasok.DocumentElement.ChildNodes(szolgIndex).InnerText, 6, "0"c) & "*** Ft"
                 Call nyomtat("//szolgaltatasok/arufizetes/osszeg", True, False, False, IsSecondPage, osszeg_text)
                 Call nyomtat("//szolgaltatasok/arufizetes/szoveg", True, False, False, IsSecondPage, "*nulla* Ft")
               End If
 
 
             Case "K_ENY_OSSZEG"
-              If szolgaltatasok.DocumentElement.ChildNodes.Item(CInt(asd)).InnerText <> "0" Then
-                osszeg_text = "*** " & AppManager.FillCharL(szolgaltatasok.DocumentElement.ChildNodes.Item(CInt(asd)).InnerText, 6, "0"c) & " *** Ft"
+              If szolgaltatasok.DocumentElement.ChildNodes.Item(szolgIndex).InnerText <> "0" Then
+                osszeg_text = "*** " & AppManager.FillCharL(szolgaltatasok.DocumentElement.ChildNodes.Item(szolgIndex).InnerText, 6, "0"c) & " *** Ft"
                 ' Only an ertek above 50000 adds the ert.jpg icon: 50000 adds none, 50001 does.
                 ' CInt requires the text to be numeric.
-                If CInt(szolgaltatasok.DocumentElement.ChildNodes(CInt(asd)).InnerText) > 50000 Then
+                If CInt(szolgaltatasok.DocumentElement.ChildNodes(szolgIndex).InnerText) > 50000 Then
                   szolgi = "ert.jpg"
                   sz = sz + 1
                 End If
               Else
-                osszeg_text = "*** " & AppManager.FillCharL(szolgaltatasok.DocumentElement.ChildNodes(CInt(asd)).InnerText, 6, "0"c) & " *** Ft"
+                osszeg_text = "*** " & AppManager.FillCharL(szolgaltatasok.DocumentElement.ChildNodes(szolgIndex).InnerText, 6, "0"c) & " *** Ft"
               End If
               Call nyomtat("//szolgaltatasok/ertek", True, False, False, IsSecondPage, osszeg_text)
             Case "K_DU"
-              If szolgaltatasok.DocumentElement.ChildNodes.Item(CInt(asd)).InnerText <> "0" Then
+              If szolgaltatasok.DocumentElement.ChildNodes.Item(szolgIndex).InnerText <> "0" Then
                 szolgi = "du_kezbesites.jpg"
                 sz = sz + 1
               End If
             Case "K_MSZ"
-              If szolgaltatasok.DocumentElement.ChildNodes.Item(CInt(asd)).InnerText <> "0" Then
+              If szolgaltatasok.DocumentElement.ChildNodes.Item(szolgIndex).InnerText <> "0" Then
                 szolgi = "sz_kezbesites.jpg"
                 sz = sz + 1
               End If
 
             Case "K_SKZ"
-              If szolgaltatasok.DocumentElement.ChildNodes.Item(CInt(asd)).InnerText <> "0" Then
+              If szolgaltatasok.DocumentElement.ChildNodes.Item(szolgIndex).InnerText <> "0" Then
                 szolgi = "skz.jpg"
                 sz = sz + 1
               End If
 
             Case "K_TEV"
-              If szolgaltatasok.DocumentElement.ChildNodes.Item(CInt(asd)).InnerText <> "0" Then
+              If szolgaltatasok.DocumentElement.ChildNodes.Item(szolgIndex).InnerText <> "0" Then
                 szolgi = "tv.jpg"
                 sz = sz + 1
               End If
             Case "K_TOR"
-              If szolgaltatasok.DocumentElement.ChildNodes.Item(CInt(asd)).InnerText <> "0" Then
+              If szolgaltatasok.DocumentElement.ChildNodes.Item(szolgIndex).InnerText <> "0" Then
                 szolgi = "tor.jpg"
                 sz = sz + 1
               End If
             Case "K_BER"
-              If szolgaltatasok.DocumentElement.ChildNodes(CInt(asd)).InnerText <> "0" Then
+              If szolgaltatasok.DocumentElement.ChildNodes(szolgIndex).InnerText <> "0" Then
                 FJ.megallapodasok.irasvedett_adatokReference.Load()
                 If FJ.megallapodasok.irasvedett_adatok.kulfadoalany = "I" Then
                   ' Subtraction binds tighter than &, so the amount is computed before " Ft" is
@@ -534,25 +534,25 @@ Friend Class frmCimiratnyomtatas
               End If
 
             Case "K_AA"
-              If szolgaltatasok.DocumentElement.ChildNodes.Item(CInt(asd)).InnerText <> "0" Then
+              If szolgaltatasok.DocumentElement.ChildNodes.Item(szolgIndex).InnerText <> "0" Then
                 szolgi = "alkalmi.jpg"
                 sz = sz + 1
               End If
             Case "K_UK"
-              If szolgaltatasok.DocumentElement.ChildNodes.Item(CInt(asd)).InnerText <> "0" Then
+              If szolgaltatasok.DocumentElement.ChildNodes.Item(szolgIndex).InnerText <> "0" Then
                 If FJ.megallapodasok.irasvedett_adatok.kulfadoalany = "I" Then
-                  ' The amount is printed only when the agreement's dsz_mod (ttt) is "D";
+                  ' The amount is printed only when the agreement's dsz_mod (dijszamitasTipus) is "D";
                   ' otherwise the line reads "0 Ft".
-                  Call nyomtat("//szolgaltatasok/utankuldes", True, False, False, IsSecondPage, IIf(ttt = "D", sz_M.DocumentElement.SelectSingleNode("alapdij").InnerText, "0") & " Ft")
+                  Call nyomtat("//szolgaltatasok/utankuldes", True, False, False, IsSecondPage, IIf(dijszamitasTipus = "D", sz_M.DocumentElement.SelectSingleNode("alapdij").InnerText, "0") & " Ft")
                 Else
-                  Call nyomtat("//szolgaltatasok/utankuldes", True, False, False, IsSecondPage, IIf(ttt = "D", szolgaltatasok.DocumentElement.ChildNodes.Item(CInt(asd)).InnerText, "0") & " Ft")
+                  Call nyomtat("//szolgaltatasok/utankuldes", True, False, False, IsSecondPage, IIf(dijszamitasTipus = "D", szolgaltatasok.DocumentElement.ChildNodes.Item(szolgIndex).InnerText, "0") & " Ft")
                 End If
               End If
           End Select
           If szolgi <> "" And sz > 0 Then
             Call ikon("ikon" & sz, IsSecondPage, szolgi, False)
           End If
-          asd = asd + 1
+          szolgIndex = szolgIndex + 1
         Loop
 
         ' An orzesi_ido of 0, 5 or 10 places its image in the next icon slot.
