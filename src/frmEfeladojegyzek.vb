@@ -166,14 +166,12 @@ Friend Class frmEfeladojegyzek
         ' This is Int16, so a run of more than 32767 items overflows on the increment.
         Dim iSorszam As Int16 = 1
         listKuldemenyekV2 = New List(Of kuldemenyek)
-        Dim aksak As New frmEfeladojegyzek.bs
 
         ' JegyzekAzonositok is a comma-separated list of ids. Items are numbered in one continuous
         ' sequence across all the lists, in id order and then by recipient name within each list.
         ' An empty entry makes CInt throw.
         For Each ieAzonosito In JegyzekAzonositok.Split(",")
-            aksak.ie = ieAzonosito
-            listKuldemenyekV2.AddRange((From k In DbManager.DbContext.kuldemenyek Where k.feladojegyzekek.id = CInt(aksak.ie) Order By k.cimzett_nev Select k).ToList)
+            listKuldemenyekV2.AddRange((From k In DbManager.DbContext.kuldemenyek Where k.feladojegyzekek.id = CInt(ieAzonosito) Order By k.cimzett_nev Select k).ToList)
         Next
         For Each pKuldemeny In listKuldemenyekV2
             ' The per-shipment values below are reset for each shipment.
@@ -558,11 +556,4 @@ Friend Class frmEfeladojegyzek
     Private Sub btnSendMail_Click(sender As System.Object, e As System.EventArgs) Handles btnSendMail.Click
         AppManager.SendEmailToCimzett(DbManager_FeladoJegyzek.GetFeladoJegyzekById(IDfj))
     End Sub
-
-    ''' <summary>
-    ''' Holds the current id while the query for each list is built.
-    ''' </summary>
-    Friend Class bs
-        Public ie As String
-    End Class
 End Class
