@@ -83,7 +83,7 @@ Friend Class frmEfeladojegyzek
         Dim ieAzonosito As String
         Dim attrName As String
         Dim xmlTetel As System.Xml.XmlNode
-        Dim IparineglozasParameterek As irasvedett_adatok
+        Dim IrasvedettAdat As irasvedett_adatok
         Dim listKuldemenyekV2 As List(Of kuldemenyek)
         Dim megallapodas As megallapodasok
         Dim pSzamlaszamok As szamlaszamok
@@ -102,7 +102,7 @@ Friend Class frmEfeladojegyzek
         feladojegyzek.szamlaszamokReference.Load()
         feladoID = feladojegyzek.feladok
         pSzamlaszamok = feladojegyzek.szamlaszamok
-        IparineglozasParameterek = DbManager_IrasVedettAdatok.GetIrasvedettAdatByID(megallapodas.irasvedett_adatok.id)
+        IrasvedettAdat = DbManager_IrasVedettAdatok.GetIrasvedettAdatByID(megallapodas.irasvedett_adatok.id)
         If String.IsNullOrEmpty(txtcel.Text) Or Not System.IO.Directory.Exists(txtcel.Text) Then
             MsgBox("A célkönyvtár nem létezik vagy nincs megadva!", MsgBoxStyle.Exclamation, "E-feladójegyzék")
             Exit Sub
@@ -142,7 +142,7 @@ Friend Class frmEfeladojegyzek
             "<adatfajlnev/>" & vbCrLf & _
             "<engedelyszam/>" & vbCrLf & _
             "</ugyfel_adatok>")
-        xmlKuldemeny.SelectSingleNode("//ugyfel_adatok/azonosito").InnerText = IparineglozasParameterek.azonosito
+        xmlKuldemeny.SelectSingleNode("//ugyfel_adatok/azonosito").InnerText = IrasvedettAdat.azonosito
         xmlKuldemeny.SelectSingleNode("//ugyfel_adatok/nev").InnerText = AppManager.RemoveSpecialXMLChar(feladoID.nev)
         xmlKuldemeny.SelectSingleNode("//ugyfel_adatok/iranyitoszam").InnerText = feladoID.irsz
         xmlKuldemeny.SelectSingleNode("//ugyfel_adatok/helyseg").InnerText = feladoID.telepules
@@ -402,7 +402,7 @@ Friend Class frmEfeladojegyzek
                         ' because PrintPage draws whatever BizonylatTexts holds.
                         BizonylatTexts.Add("Számlaszám: " & pSzamlaszamok.szamlaszam)
                         BizonylatTexts.Add("Továbbítás módja: " & cb_tipus.Text)
-                        BizonylatTexts.Add("Ügyfél azonosító: " & IparineglozasParameterek.azonosito)
+                        BizonylatTexts.Add("Ügyfél azonosító: " & IrasvedettAdat.azonosito)
                         BizonylatTexts.Add("Ügyfél neve: " & feladoID.nev.ToString)
                         BizonylatTexts.Add("Továbbítás: " & Today)
                         BizonylatTexts.Add("Tételszám: " & listKuldemenyekV2.Count)
