@@ -43,7 +43,7 @@ Friend Class frmKereses
 	Private Sub ExportXML(ByVal Filename As String)
 		Dim I As Integer
 		Dim Sor As clsKeresesiEredmeny
-		Dim xmlDocument_Renamed As System.Xml.XmlDocument
+		Dim ExportDoc As System.Xml.XmlDocument
 		Dim xmlElem, Element As System.Xml.XmlElement
 		
 		FolymatJelzo.Minimum = 0
@@ -51,10 +51,10 @@ Friend Class frmKereses
 		FolymatJelzo.Maximum = KeresesiEredmenyek.Count
 		FolymatJelzo.Visible = True
 		
-		xmlDocument_Renamed = New System.Xml.XmlDocument
+		ExportDoc = New System.Xml.XmlDocument
 		' XmlDocument.Save writes the file in the encoding named in this declaration.
-		xmlDocument_Renamed.LoadXml("<?xml version=""1.0"" encoding=""iso-8859-2""?><export/>")
-		xmlElem = xmlDocument_Renamed.DocumentElement
+		ExportDoc.LoadXml("<?xml version=""1.0"" encoding=""iso-8859-2""?><export/>")
+		xmlElem = ExportDoc.DocumentElement
 		I = 0
 		For	Each Sor In KeresesiEredmenyek
 			' This repaints so the progress bar moves while the loop blocks the UI thread.
@@ -62,77 +62,77 @@ Friend Class frmKereses
 			I = I + 1
 			' xmlElem is reused for each field element, so it is reset to the root before
 			' appending the next "sor".
-			xmlElem = xmlDocument_Renamed.DocumentElement
+			xmlElem = ExportDoc.DocumentElement
 			
-			Element = xmlDocument_Renamed.CreateElement("sor")
+			Element = ExportDoc.CreateElement("sor")
 			xmlElem.AppendChild(Element)
 
-            xmlElem = xmlDocument_Renamed.CreateElement("sorszam")
+            xmlElem = ExportDoc.CreateElement("sorszam")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = CStr(I)
-            xmlElem = xmlDocument_Renamed.CreateElement("nev")
+            xmlElem = ExportDoc.CreateElement("nev")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Nev
-            xmlElem = xmlDocument_Renamed.CreateElement("iranyitoszam")
+            xmlElem = ExportDoc.CreateElement("iranyitoszam")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Iranyitoszam
-            xmlElem = xmlDocument_Renamed.CreateElement("telepules")
+            xmlElem = ExportDoc.CreateElement("telepules")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Telepules
-            xmlElem = xmlDocument_Renamed.CreateElement("cim")
+            xmlElem = ExportDoc.CreateElement("cim")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Cim
-            xmlElem = xmlDocument_Renamed.CreateElement("tomeg")
+            xmlElem = ExportDoc.CreateElement("tomeg")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = CStr(Sor.Tomeg)
-            xmlElem = xmlDocument_Renamed.CreateElement("alapdij")
+            xmlElem = ExportDoc.CreateElement("alapdij")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = CStr(Sor.Alapdij)
-            xmlElem = xmlDocument_Renamed.CreateElement("erteknyilvanitas")
+            xmlElem = ExportDoc.CreateElement("erteknyilvanitas")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = CStr(Sor.Erteknyilvanitas)
-            xmlElem = xmlDocument_Renamed.CreateElement("utanvet")
+            xmlElem = ExportDoc.CreateElement("utanvet")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = CStr(Sor.Utanvet)
-            xmlElem = xmlDocument_Renamed.CreateElement("efc")
+            xmlElem = ExportDoc.CreateElement("efc")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.EFCEmailCim
-            xmlElem = xmlDocument_Renamed.CreateElement("szolgaltatasok")
+            xmlElem = ExportDoc.CreateElement("szolgaltatasok")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Tobbletszolgaltatasok
-            xmlElem = xmlDocument_Renamed.CreateElement("dij")
+            xmlElem = ExportDoc.CreateElement("dij")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = CStr(Sor.Dij)
-            xmlElem = xmlDocument_Renamed.CreateElement("ragszam")
+            xmlElem = ExportDoc.CreateElement("ragszam")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Ragszam
-            xmlElem = xmlDocument_Renamed.CreateElement("ugyfeladat1")
+            xmlElem = ExportDoc.CreateElement("ugyfeladat1")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Ugyfeladat1
-            xmlElem = xmlDocument_Renamed.CreateElement("ugyfeladat2")
+            xmlElem = ExportDoc.CreateElement("ugyfeladat2")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Ugyfeladat2
-            xmlElem = xmlDocument_Renamed.CreateElement("megjegyzes")
+            xmlElem = ExportDoc.CreateElement("megjegyzes")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Megjegyzes
-            xmlElem = xmlDocument_Renamed.CreateElement("email")
+            xmlElem = ExportDoc.CreateElement("email")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.EmailCim
-            xmlElem = xmlDocument_Renamed.CreateElement("telefon")
+            xmlElem = ExportDoc.CreateElement("telefon")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Telefonszam
-            xmlElem = xmlDocument_Renamed.CreateElement("partnerkod")
+            xmlElem = ExportDoc.CreateElement("partnerkod")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.Partnerkod
-            xmlElem = xmlDocument_Renamed.CreateElement("jegyzeknev")
+            xmlElem = ExportDoc.CreateElement("jegyzeknev")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = Sor.FeladojegyzekNeve
-            xmlElem = xmlDocument_Renamed.CreateElement("feladasdatuma")
+            xmlElem = ExportDoc.CreateElement("feladasdatuma")
             Element.AppendChild(xmlElem)
             xmlElem.InnerText = CStr(Sor.FeladasDatuma)
             FolymatJelzo.Value = FolymatJelzo.Value + 1
         Next Sor
-		xmlDocument_Renamed.Save(Filename)
+		ExportDoc.Save(Filename)
 		FolymatJelzo.Visible = False
 	End Sub
 	
