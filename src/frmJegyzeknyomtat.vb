@@ -104,19 +104,19 @@ Friend Class frmJegyzeknyomtat
 
             Dim sutalvany As String = "&nbsp;"
             Dim fDij As String = "&nbsp;"
-            For Each kodAsd As XmlNode In fejlecDoc.DocumentElement.ChildNodes
-                Select Case kodAsd.Name
+            For Each szolgNode As XmlNode In fejlecDoc.DocumentElement.ChildNodes
+                Select Case szolgNode.Name
                     Case "K_UV_OSSZEG"
                         ' A value of "0" leaves the cell blank.
-                        If kodAsd.InnerText <> "0" Then
-                            sutalvany = kodAsd.InnerText
+                        If szolgNode.InnerText <> "0" Then
+                            sutalvany = szolgNode.InnerText
                         End If
                     Case "K_ENY_OSSZEG"
-                        If kodAsd.InnerText <> "0" Then
-                            fDij = kodAsd.InnerText
+                        If szolgNode.InnerText <> "0" Then
+                            fDij = szolgNode.InnerText
                         End If
                     Case "K_BER"
-                        If kodAsd.InnerText <> "0" Then
+                        If szolgNode.InnerText <> "0" Then
                             ' A non-zero K_BER blanks the fee cell, and that shipment then adds
                             ' nothing to the total.
                             dij_str = "&nbsp;"
