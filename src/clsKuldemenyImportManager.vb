@@ -1037,7 +1037,7 @@ L0:     If Not sw Is Nothing Then sw.Close()
         Kuldemenyek.Add(New clsKuldemeny With {.RekordAzonosito = id, .Ragszam = AppManager.GetRagszamFromKuldemenyRagszamViewRow(DbManager.GetKuldemenyRagszamViewByKuldemenyID(id).Rows(0))})
     End Sub
 
-    Private Sub Class_Initialize_Renamed()
+    Private Sub Class_Initialize()
         ' SikeresImportalas starts False for every new instance.
         SikeresImportalas = False
     End Sub
@@ -1051,6 +1051,6 @@ L0:     If Not sw Is Nothing Then sw.Close()
         tmpRagszamok = (From p In DbManager.DbContext.ragszamok Select p).ToList
         tmpIrasVedettAdat = (From p In DbManager.DbContext.irasvedett_adatok Select p).ToList
 
-        Class_Initialize_Renamed()
+        Class_Initialize()
     End Sub
 End Class
