@@ -92,8 +92,6 @@ Partial Friend Class frmNewKuldemeny
 
         KuldemenyCount = 0
 
-        lstIDk = New List(Of Integer)
-
         ToolTip1.SetToolTip(editEmail, "Szabályos e-mail cím pl.: valaki@valami.hu")
         ToolTip1.SetToolTip(editTelefon, "A telefonszám formátumának illeszkednie kell valamely mintához: 1-1234567, 23-123456, 70-1234567")
 

@@ -62,7 +62,6 @@ Partial Class frmNewKuldemeny
     Private IDfj As Integer
     Private IsNew As Boolean
     Private MegalapodasRow As megallapodasok
-    Private lstIDk As List(Of Integer)
     Private ResultXml As System.Xml.XmlDocument
     Private flagDUSZO As Short
     Private IsMultiSelect As Boolean
@@ -72,7 +71,7 @@ Partial Class frmNewKuldemeny
     Private editFieldInChange As Boolean
     Private DijszamitasInLoad As Boolean
     ''' <summary>
-    ''' Created with New, so it is an empty list from construction on. lstIDk, Cimhelyek and the XML
+    ''' Created with New, so it is an empty list from construction on. Cimhelyek and the XML
     ''' documents have no initializer and are Nothing until assigned.
     ''' </summary>
     Private KuldemenyekTable As New List(Of kuldemenyek)
