@@ -288,7 +288,7 @@ Friend Class frmImportalandoKuldemenyekModositasa
         Select Case y
             ' The postcode and settlement columns both open the settlement picker, so the two
             ' values always change together.
-            Case 2, 3
+            Case Oszlopok.Iranyitoszam, Oszlopok.Telepules
 
                 Dim frmTelepulesValasztas As New frmTelepulesValasztas
 
@@ -303,8 +303,8 @@ Friend Class frmImportalandoKuldemenyekModositasa
                     rekord.Iranyitoszam = frmTelepulesValasztas.mIranyitoszam
                     rekord.Telepules = frmTelepulesValasztas.mTelepules
 
-                    KuldemenyTabla.Rows(x).Cells(2).Value = rekord.Iranyitoszam
-                    KuldemenyTabla.Rows(x).Cells(3).Value = rekord.Telepules
+                    KuldemenyTabla.Rows(x).Cells(Oszlopok.Iranyitoszam).Value = rekord.Iranyitoszam
+                    KuldemenyTabla.Rows(x).Cells(Oszlopok.Telepules).Value = rekord.Telepules
 
                     AdatokUjraellenorzese()
                 End If
@@ -317,7 +317,7 @@ Friend Class frmImportalandoKuldemenyekModositasa
                     ' refused.
                     If CType(ert, Integer) = CType(ert, Double) Then
                         rekord.Tomeg = CType(ert, Integer)
-                        KuldemenyTabla.Rows(x).Cells(5).Value = rekord.Tomeg
+                        KuldemenyTabla.Rows(x).Cells(Oszlopok.Tomeg).Value = rekord.Tomeg
 
                         AdatokUjraellenorzese()
                     Else
@@ -330,14 +330,14 @@ Friend Class frmImportalandoKuldemenyekModositasa
             ' Stored without a local check. The re-check that follows decides whether it is valid.
             Case Oszlopok.Kulonszolgaltatasok
                 rekord.Kulonszolgaltatasok = AppManager.InputBoxEx("Különszolgáltatások módosítása", "Különszolgáltatások:", rekord.Kulonszolgaltatasok)
-                KuldemenyTabla.Rows(x).Cells(8).Value = rekord.Kulonszolgaltatasok
+                KuldemenyTabla.Rows(x).Cells(Oszlopok.Kulonszolgaltatasok).Value = rekord.Kulonszolgaltatasok
                 AdatokUjraellenorzese()
             Case Oszlopok.ertek
                 Dim ertek As String = AppManager.InputBoxEx("Értéknyilvánítás módosítása", "Értéknyilvánítás:", rekord.Erteknyilvanitas)
                 If IsNumeric(ertek) Then
                     If CType(ertek, Integer) = CType(ertek, Double) Then
                         rekord.Erteknyilvanitas = CType(ertek, Integer)
-                        KuldemenyTabla.Rows(x).Cells(9).Value = rekord.Erteknyilvanitas
+                        KuldemenyTabla.Rows(x).Cells(Oszlopok.ertek).Value = rekord.Erteknyilvanitas
                         AdatokUjraellenorzese()
                     Else
                         MsgBox("Nem megfelelő érték!", MsgBoxStyle.Critical)
@@ -351,7 +351,7 @@ Friend Class frmImportalandoKuldemenyekModositasa
                 If IsNumeric(utanvetelErtek) Then
                     If CType(utanvetelErtek, Integer) = CType(utanvetelErtek, Double) Then
                         rekord.Utanvetel = CType(utanvetelErtek, Integer)
-                        KuldemenyTabla.Rows(x).Cells(10).Value = rekord.Utanvetel
+                        KuldemenyTabla.Rows(x).Cells(Oszlopok.Utanvetel).Value = rekord.Utanvetel
                         AdatokUjraellenorzese()
                     Else
                         MsgBox("Nem megfelelő érték!", MsgBoxStyle.Critical)
