@@ -123,38 +123,33 @@ EndFunction:
         ProgressBar1.Minimum = 0
 
         kapcsolat.Open()
-        ' Tables are emptied child-first (kuldemenyek before feladojegyzekek, irasvedett_adatok
-        ' last), the reverse of the insert order below, so no row is deleted while rows that
-        ' reference it still exist.
-        For Each s In tabla_nevek
-            parancs.CommandText = "DELETE " & s
-            Try
-                parancs.ExecuteNonQuery()
-            Catch
-                kapcsolat.Close()
-                Throw
-            End Try
-        Next
-        tabla_nevek.Clear()
-        ' Inserts run parent-first: feladojegyzekek reference megallapodasok, feladok and
-        ' szamlaszamok, and kuldemenyek reference feladojegyzekek and ragszamok, so each
-        ' referenced table is loaded earlier.
-        If Not IsResszleges Then
-            tabla_nevek.Add("irasvedett_adatok")
-            tabla_nevek.Add("szamlaszamok")
-            tabla_nevek.Add("megallapodasok")
-            tabla_nevek.Add("feladok")
-            tabla_nevek.Add("feladojegyzekek")
-            tabla_nevek.Add("ragszamok")
-            tabla_nevek.Add("kuldemenyek")
-        End If
-        tabla_nevek.Add("beallitasok")
-        tabla_nevek.Add("bizonylatok")
-        tabla_nevek.Add("kodkatalogus")
-        tabla_nevek.Add("partnerek")
-        Dim oRow As DataRow
-        Dim oCol As DataColumn
         Try
+            ' Tables are emptied child-first (kuldemenyek before feladojegyzekek, irasvedett_adatok
+            ' last), the reverse of the insert order below, so no row is deleted while rows that
+            ' reference it still exist.
+            For Each s In tabla_nevek
+                parancs.CommandText = "DELETE " & s
+                parancs.ExecuteNonQuery()
+            Next
+            tabla_nevek.Clear()
+            ' Inserts run parent-first: feladojegyzekek reference megallapodasok, feladok and
+            ' szamlaszamok, and kuldemenyek reference feladojegyzekek and ragszamok, so each
+            ' referenced table is loaded earlier.
+            If Not IsResszleges Then
+                tabla_nevek.Add("irasvedett_adatok")
+                tabla_nevek.Add("szamlaszamok")
+                tabla_nevek.Add("megallapodasok")
+                tabla_nevek.Add("feladok")
+                tabla_nevek.Add("feladojegyzekek")
+                tabla_nevek.Add("ragszamok")
+                tabla_nevek.Add("kuldemenyek")
+            End If
+            tabla_nevek.Add("beallitasok")
+            tabla_nevek.Add("bizonylatok")
+            tabla_nevek.Add("kodkatalogus")
+            tabla_nevek.Add("partnerek")
+            Dim oRow As DataRow
+            Dim oCol As DataColumn
             For Each s In tabla_nevek
                 ' The import runs on the UI thread, so the form is repainted by hand for each
                 ' table.
@@ -200,7 +195,6 @@ EndFunction:
                 Next
                 ProgressBar1.Value += 1
             Next
-            kapcsolat.Close()
         Catch ex As Exception
             Throw ex
         Finally
