@@ -209,7 +209,6 @@ Public Class DbManager
             ' CloseConnection closes conn together with the reader.
             results = command.ExecuteReader(CommandBehavior.CloseConnection)
             returnDt.Load(results, LoadOption.OverwriteChanges)
-            conn.Close()
         Catch ex As Exception
             Throw (ex)  ' caused by errors in sql statement
         Finally
