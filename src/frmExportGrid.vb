@@ -80,26 +80,22 @@ Friend Class frmExportGrid
 				Call WriteOutRow(iRow)
 			Next iRow
 			
-			Select Case FFileType
-				Case TFileType.ftCSV
-          hasError = Not (AppManager.WriteToFile(strCSV, editFileName.Text))
-				Case TFileType.ftXML
-          Try
-            Call xmlExport.Save(editFileName.Text)
-          Catch ex As Exception
-            hasError = True
-          End Try
-          xmlExport = Nothing
-				Case TFileType.ftXLS
-          ' As in frmExportKuldemenyek, the CSV text is read back into rows for the sheet.
-          Dim ole As New clsOleXlsManager
-          Call AppManager.InitExcel(ole, editFileName.Text)
-          Try
-            ole.CreateNewXlsFile(AppManager.ReadCSV(strCSV, False))
-          Catch ex As Exception
-            hasError = True
-          End Try
-			End Select
+			Try
+				Select Case FFileType
+					Case TFileType.ftCSV
+              hasError = Not (AppManager.WriteToFile(strCSV, editFileName.Text))
+					Case TFileType.ftXML
+              Call xmlExport.Save(editFileName.Text)
+              xmlExport = Nothing
+					Case TFileType.ftXLS
+              ' As in frmExportKuldemenyek, the CSV text is read back into rows for the sheet.
+              Dim ole As New clsOleXlsManager
+              Call AppManager.InitExcel(ole, editFileName.Text)
+              ole.CreateNewXlsFile(AppManager.ReadCSV(strCSV, False))
+				End Select
+			Catch ex As Exception
+				hasError = True
+			End Try
 			
 			If hasError Then
 				MsgBox("Export állomány létrehozása sikertelen!", MsgBoxStyle.Critical, "Exportálás")
