@@ -85,9 +85,8 @@ Friend Class frmPartnerek
 
     If frmNewPartner.MyShow(dgvPartnerek.Rows(dgvPartnerek.SelectedCells(0).RowIndex).Cells(0).Value, Me) = Windows.Forms.DialogResult.OK Then
       ' Selection is restored by the partner's id and column.
-      Dim rowID As Short = CShort(dgvPartnerek.SelectedCells(0).RowIndex)
       Dim colID As Short = CShort(dgvPartnerek.SelectedCells(0).ColumnIndex)
-      Dim idt As Integer = dgvPartnerek.Rows(rowID).Cells(0).Value
+      Dim idt As Integer = dgvPartnerek.Rows(dgvPartnerek.SelectedCells(0).RowIndex).Cells(0).Value
       ReloadGrid()
       If Not String.IsNullOrEmpty(editFind.Text) Then editFind_TextChanged(editFind, New System.EventArgs)
       GotoID(idt, colID)
