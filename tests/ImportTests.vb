@@ -59,10 +59,7 @@ Public Class ImportTests
                                                f.btnStart.PerformClick()
                                                f.Close()
                                            End Sub)
-            ui.On(Of frmTelepulesValasztas)(Sub(f)
-                                                f.editIrsz.Text = "6720"
-                                                f.btnOK.PerformClick()
-                                            End Sub)
+            ui.PickPostcode("6720")
             ui.On(Of frmImportalandoKuldemenyekModositasa)(Sub(f)
                                                                 counts.Add(f.JavitottTetelekSzama.Text)
                                                                 Ui.DoubleClick(f.KuldemenyTabla, 2, 1)

@@ -132,10 +132,7 @@ Public Class PartnerTests
                                          f.Value.Text = "Kiss Éva"
                                          f.OKButton.PerformClick()
                                      End Sub)
-            ui.On(Of frmTelepulesValasztas)(Sub(f)
-                                                f.editIrsz.Text = "6720"
-                                                f.btnOK.PerformClick()
-                                            End Sub)
+            ui.PickPostcode("6720")
             ImportExport(ui, True, file)
             Assert.Equal({"A partnerek importálása megtörtént!"}, ui.Texts.ToArray())
         End Using

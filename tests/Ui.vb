@@ -66,6 +66,14 @@ Public Class Ui
         Next
     End Sub
 
+    ''' <summary>The town picker is answered as a user does it: a postcode typed in, then OK.</summary>
+    Public Sub PickPostcode(ByVal irsz As String)
+        [On](Of frmTelepulesValasztas)(Sub(f)
+                                           f.editIrsz.Text = irsz
+                                           f.btnOK.PerformClick()
+                                       End Sub)
+    End Sub
+
     ''' <summary>A user's click: a check box changes and raises CheckStateChanged only when clicked.</summary>
     Public Shared Sub Click(ByVal c As Control)
         GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(c, {EventArgs.Empty})
