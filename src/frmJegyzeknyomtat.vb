@@ -76,8 +76,9 @@ Friend Class frmJegyzeknyomtat
                 csopTxt = csopTxt & fpf
             End If
 
-            If pageNumber > 1 Then
-                ' From the second page on, a page holds 34 rows.
+            If pageNumber > 0 Then
+                ' Once the first row has opened page 1, a break follows every 34th row after it, so page 1
+                ' holds 35 rows and each later page 34.
                 pageRowSum = 34
             End If
 

@@ -167,6 +167,17 @@ Public Class FeladojegyzekTests
         Next
         Assert.Contains("Meg&aacute;llapod&aacute;s: M2", html)
         Assert.Contains("<b>1800</b>", html)
+        ' A list longer than a page breaks once and repeats the column header on the next page.
+        For n = 1 To 38
+            NewItem(fj, 0)
+        Next
+        Try
+            Forms.frmJegyzeknyomtat.MyShow(fj.id, Nothing)
+        Catch ex As ComponentModel.Win32Exception
+        End Try
+        html = File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "feladojegyzek.html"))
+        Assert.Equal(1, Text.RegularExpressions.Regex.Matches(html, "page-break-after:always").Count)
+        Assert.Equal(2, Text.RegularExpressions.Regex.Matches(html, "<th>Sorsz").Count)
     End Sub
 
     <Fact>
