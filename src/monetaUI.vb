@@ -693,9 +693,8 @@ Public Class clsBarCode
     If FontU IsNot Nothing Then FontU.Dispose()
     Bmp.Dispose()
 
-    ' Every call overwrites this file. If the write fails, it throws before the bitmap is
-    ' returned.
-    out.Save("c:\barnew.tiff", Imaging.ImageFormat.Tiff)
+    ' Each call writes its own copy into the user's temp folder, which the user can always write.
+    out.Save(IO.Path.Combine(IO.Path.GetTempPath(), "barnew_" & Guid.NewGuid().ToString("N") & ".tiff"), Imaging.ImageFormat.Tiff)
 
 
     Return out
