@@ -156,12 +156,7 @@ Public Class FeladojegyzekTests
     Sub PrintedListHoldsTheItemsAndTheirTotal()
         Dim fj = NewOpenList()
         Dim ids = {NewItem(fj).id, NewItem(fj, 0).id}
-        Try
-            Forms.frmJegyzeknyomtat.MyShow(fj.id, Nothing)
-        Catch ex As ComponentModel.Win32Exception
-            ' Mono cannot hand the page to the desktop's browser; that is not part of the test.
-        End Try
-        Dim html = File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "feladojegyzek.html"))
+        Dim html = PrintedList(fj.id)
         For Each id In ids
             Assert.Contains(AppManager.ragszam_full(fj.id, id), html)
         Next
@@ -171,14 +166,20 @@ Public Class FeladojegyzekTests
         For n = 1 To 38
             NewItem(fj, 0)
         Next
-        Try
-            Forms.frmJegyzeknyomtat.MyShow(fj.id, Nothing)
-        Catch ex As ComponentModel.Win32Exception
-        End Try
-        html = File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "feladojegyzek.html"))
+        html = PrintedList(fj.id)
         Assert.Equal(1, Text.RegularExpressions.Regex.Matches(html, "page-break-after:always").Count)
         Assert.Equal(2, Text.RegularExpressions.Regex.Matches(html, "<th>Sorsz").Count)
     End Sub
+
+    ''' <summary>Prints the list as "Nyomtatás" does and returns the HTML page it writes.</summary>
+    Private Function PrintedList(ByVal id As Integer) As String
+        Try
+            Forms.frmJegyzeknyomtat.MyShow(id, Nothing)
+        Catch ex As ComponentModel.Win32Exception
+            ' Mono cannot hand the page to the desktop's browser; that is not part of the test.
+        End Try
+        Return File.ReadAllText(Path.Combine(My.Application.Info.DirectoryPath, "feladojegyzek.html"))
+    End Function
 
     <Fact>
     Sub ElectronicListWindowMailsTheRecipientsAndWritesTheListToTheFolder()
